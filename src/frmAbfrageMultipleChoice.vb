@@ -598,45 +598,7 @@ Friend Class frmAbfrageMultipleChoice
                     End If
                 End If
             Else
-                ' Sessions with fewer than 4 answers never reach the log.
-                If AnzahlAbgefragte >= 4 Then
-                    ' The log holds at most 2000 entries. Once it is full, this session is not
-                    ' logged.
-                    If 2000 >= AnzahlProtokolleinträge + 1 Then
-                        AnzahlProtokolleinträge = AnzahlProtokolleinträge + 1
-                        AktuellerProtokolleintrag = AnzahlProtokolleinträge
-                        If Not MultiUnitAbfrage Then
-                            ProtokollEintrag(AktuellerProtokolleintrag).Lektion = frmVokabelTrainer.LB_Lektionen.Text
-                        Else
-                            ProtokollEintrag(AktuellerProtokolleintrag).Lektion = "Multi Unit"
-                        End If
-                        ProtokollEintrag(AktuellerProtokolleintrag).Datum = AbfrageStart
-                        ProtokollEintrag(AktuellerProtokolleintrag).AbgefragteBedeutung = My.Settings.VokabelAbfrageAbgefragteBedeutung
-                        ProtokollEintrag(AktuellerProtokolleintrag).Nutzer = My.Settings.BenutzerName
-                        ProtokollEintrag(AktuellerProtokolleintrag).ZeitGesamt = GesamtAbfrageDauer
-                        ProtokollEintrag(AktuellerProtokolleintrag).Richtig = AnzahlRichtige
-                        ProtokollEintrag(AktuellerProtokolleintrag).Abgefragt = AnzahlAbgefragte
-                        ProtokollEintrag(AktuellerProtokolleintrag).Prozent = Prozent
-                        ProtokollEintrag(AktuellerProtokolleintrag).Note = Notengebung(Prozent, 1)
-                        ProtokollEintrag(AktuellerProtokolleintrag).Sprache = frmVokabelTrainer.LB_Sprachen.Text
-                        ProtokollEintrag(AktuellerProtokolleintrag).Abfrageart = eAbfrageArt.MultipleChoiceAbfrage
-                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ZeitProVokabel
-                        SchreibeProtokoll()
-                    Else
-                        MsgBox("Die Abfrage konnte nicht in das Protokoll eingetragen werden! Das Protokoll enthält bereits die maximale Anzahl von " & CStr(2000) & " Einträgen. Setzen Sie das Protokoll zurück, damit die Abfragen wieder gespeichert werden können.", MsgBoxStyle.Critical, "Protokoll")
-                    End If
-                End If
-                If Not MultiUnitAbfrage Then
-                    SchreibeVokabeln()
-                Else
-                    ' Multi-unit words are written back only if something was answered. They are
-                    ' always reloaded, and multi-unit mode then ends.
-                    If AnzahlAbgefragteKomplett > 0 Then 'z.B. Zeitbegrenzung
-                        SchreibeMultiUnitVokabeln()
-                    End If
-                    LeseVokabeln()
-                    MultiUnitAbfrage = False
-                End If
+                SpeichereAbfrage(eAbfrageArt.MultipleChoiceAbfrage)
             End If
         End If
     End Sub

@@ -1443,44 +1443,7 @@ Friend Class frmAbfrageTexteingabe
 					End If
 				End If
 			Else
-				' A log entry is written only after at least 4 answers and while the log holds
-				' fewer than 2000 entries.
-				If AnzahlAbgefragte >= 4 Then
-					If 2000 >= AnzahlProtokolleinträge + 1 Then
-						AnzahlProtokolleinträge = AnzahlProtokolleinträge + 1
-						AktuellerProtokolleintrag = AnzahlProtokolleinträge
-						If Not MultiUnitAbfrage Then
-							ProtokollEintrag(AktuellerProtokolleintrag).Lektion = frmVokabelTrainer.LB_Lektionen.Text
-						Else
-							ProtokollEintrag(AktuellerProtokolleintrag).Lektion = "Multi Unit"
-						End If
-						ProtokollEintrag(AktuellerProtokolleintrag).Datum = AbfrageStart
-						ProtokollEintrag(AktuellerProtokolleintrag).AbgefragteBedeutung = My.Settings.VokabelAbfrageAbgefragteBedeutung
-						ProtokollEintrag(AktuellerProtokolleintrag).Nutzer = My.Settings.BenutzerName
-						ProtokollEintrag(AktuellerProtokolleintrag).ZeitGesamt = GesamtAbfrageDauer
-						ProtokollEintrag(AktuellerProtokolleintrag).Richtig = AnzahlRichtige
-						ProtokollEintrag(AktuellerProtokolleintrag).Abgefragt = AnzahlAbgefragte
-						ProtokollEintrag(AktuellerProtokolleintrag).Prozent = Prozent
-						ProtokollEintrag(AktuellerProtokolleintrag).Note = Notengebung(Prozent, 0)
-						ProtokollEintrag(AktuellerProtokolleintrag).Sprache = frmVokabelTrainer.LB_Sprachen.Text
-						ProtokollEintrag(AktuellerProtokolleintrag).Abfrageart = 0
-						ProtokollEintrag(AnzahlProtokolleinträge).sVok = ZeitProVokabel
-						SchreibeProtokoll()
-					Else
-						MsgBox("Die Abfrage konnte nicht in das Protokoll eingetragen werden! Das Protokoll enthält bereits die maximale Anzahl von " & CStr(2000) & " Einträgen. Setzen Sie das Protokoll zurück, damit die Abfragen wieder gespeichert werden können.", MsgBoxStyle.Critical, "Protokoll")
-					End If
-				End If
-				If Not MultiUnitAbfrage Then
-					SchreibeVokabeln()
-				Else
-					' Multi-unit results are written only if anything was asked. LeseVokabeln and
-					' the reset of MultiUnitAbfrage run either way.
-					If AnzahlAbgefragteKomplett > 0 Then
-						SchreibeMultiUnitVokabeln()
-					End If
-					LeseVokabeln()
-					MultiUnitAbfrage = False
-				End If
+				SpeichereAbfrage(0)
 			End If
 		End If
 	End Sub

@@ -4,9 +4,6 @@ Public Class frmBenutzerAuswahl2
     ''' select-all box.
     ''' </summary>
     Public Sub LadeSchueler(ByVal quellpfad As String)
-        Dim dinfo As New System.IO.DirectoryInfo(quellpfad)
-        Dim FileList As System.IO.DirectoryInfo() = dinfo.GetDirectories("*.ovb")
-        Dim datei As IO.DirectoryInfo
         Dim FileName As String
 
         On Error Resume Next
@@ -14,23 +11,33 @@ Public Class frmBenutzerAuswahl2
         ' Runs after Clear, so the CheckedChanged handler finds no items to uncheck.
         Me.CheckBoxAlle.Checked = False
 
-        If FileList.Length > 0 Then
-
-            For Each datei In FileList
-
-                FileName = datei.ToString
-                ' Drops the four-character extension, so "abc.ovb" becomes "abc".
-                FileName = Mid(FileName, 1, Len(FileName) - 4)
-                'Von der Liste ausnehmen: die Datei für den derzeitigen Benutzer
-                If My.Settings.BenutzerPfad <> (quellpfad & FileName & ".ovb") Then
-                    Me.CheckedListBox1.Items.Add(FileName)
-                End If
-            Next
-
-
-        End If
+        For Each FileName In Benutzernamen(quellpfad)
+            'Von der Liste ausnehmen: die Datei für den derzeitigen Benutzer
+            If My.Settings.BenutzerPfad <> (quellpfad & FileName & ".ovb") Then
+                Me.CheckedListBox1.Items.Add(FileName)
+            End If
+        Next
 
     End Sub
+
+    ''' <summary>
+    ''' The users in quellpfad: every subfolder matching *.ovb, named without its extension.
+    ''' </summary>
+    Public Shared Function Benutzernamen(ByVal quellpfad As String) As List(Of String)
+        Dim dinfo As New System.IO.DirectoryInfo(quellpfad)
+        Dim FileList As System.IO.DirectoryInfo() = dinfo.GetDirectories("*.ovb")
+        Dim datei As IO.DirectoryInfo
+        Dim FileName As String
+        Dim Namen As New List(Of String)
+
+        For Each datei In FileList
+            FileName = datei.ToString
+            ' Drops the four-character extension, so "abc.ovb" becomes "abc".
+            FileName = Mid(FileName, 1, Len(FileName) - 4)
+            Namen.Add(FileName)
+        Next
+        Return Namen
+    End Function
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = Windows.Forms.DialogResult.OK

@@ -553,7 +553,7 @@ L1:
         mnuExtrasVokabelTauschbörse_Click(mnuExtrasVokabelTauschbörse, New System.EventArgs())
     End Sub
 
-    Private Sub ToolStripContainer_ContentPanel_Load(sender As Object, e As System.EventArgs) Handles ToolStripContainer.Load
+    Private Sub ToolStripContainer_ContentPanel_Load(sender As Object, e As System.EventArgs)
 
     End Sub
 

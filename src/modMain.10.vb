@@ -1,9 +1,7 @@
 Imports ObneZo.modExcel
 Imports ObneZo.Form1
 Imports ObneZo.modIniFile
-Imports ObneZo.frmVokabelDisplay
 Imports ObneZo.ModTasks
-Imports ObneZo.frmVokabelTrainer
 Imports Microsoft.Win32
 Imports System.Runtime.InteropServices
 
@@ -21,13 +19,11 @@ Partial Module modMain
     Public IstSL As Boolean
     Public NURSCHUELER As Boolean
 
-    Private Declare Function GetCursorPos Lib "user32" (ByRef lpPoint As POINTAPI) As Integer
 
     Public AppPath As String
 
     Public HilfeSpeicherort As String
 
-    Public DirectHelpBackColor As Color
 
 #Region "Konfiguration der Einstellungen"
     Public Sub LeseFensterstatus(ByVal Fenster As System.Windows.Forms.Form)

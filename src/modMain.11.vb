@@ -688,9 +688,9 @@ L0:
                 ' The colons are escaped so Format writes a literal ":" instead of the culture's
                 ' time separator. This keeps the stored text independent of the culture.
                 Return Format(DateTime, "yyyy-MM-dd HH\:mm\:ss")
-            Case DateTimeTypeEnum.DateOnly
+            Case DateTimeTypeEnum.OnlyDate
                 Return Format(DateTime, "yyyy-MM-dd")
-            Case DateTimeTypeEnum.TimeOnly
+            Case DateTimeTypeEnum.OnlyTime
                 Return Format(DateTime, "HH\:mm\:ss")
             Case Else
                 Return Format(DateTime, "yyyy-MM-dd HH\:mm\:ss")
@@ -703,7 +703,6 @@ L0:
 #Region "NET Funktionen"
 
     Public Const ProgrammMutex As String = "iTrainerMutex"
-    Public MyHelpProvider As HelpProvider
     Public FontNormal As Font
     Public FontNormalB As Font
     Public FontNormalU As Font
@@ -711,10 +710,6 @@ L0:
     Public FontSmallB As Font
     Public FontSmallU As Font
     Public FontSonderzeichen As Font
-    ''' <summary>
-    ''' Filled from index 1 up to AnzahlVokabelTauschbörsenEinträge; index 0 is unused.
-    ''' </summary>
-    Public VokabelTauschbörse() As VokabelTauschbörseVar
     Public AnzahlVokabelTauschbörsenEinträge As Short
 
 #End Region

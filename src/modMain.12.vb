@@ -6,7 +6,6 @@ Partial Module modMain
     Public Const ProgrammVersion As String = "50.0"
     Public Const AppStandardVersionsInfo As String = "Unbekannt"
     Public Const iTrainerTrennzeichenErsatz As String = "<>"
-    Public Const FarbeZiemlichLangsam As Integer = 255
     Private Const CSIDL_FLAG_DONT_VERIFY As Long = &H4000
     Private Const CSIDL_FLAG_CREATE As Long = &H8000
     Private Const E_INVALIDARG As Long = &H80070057
@@ -420,6 +419,23 @@ Fehler1:
         VokabelTauschbörse = 1
         RegNow = 2
         NewKey = 3
+    End Enum
+
+    Public Enum eAbgefragteBedeutung As Integer
+        Fremdsprache = 1
+        Heimatsprache = 2
+        Beliebig = 3
+    End Enum
+
+    Public Enum eAbfrageArt As Integer
+        NormaleAbfrage = 0
+        MultipleChoiceAbfrage = 1
+    End Enum
+
+    Public Enum eAbfrageErgebnis As Short
+        RichtigOhneTipp = RichtigkeitsfaktorNorm
+        Richtig = RichtigkeitsfaktorNormTip
+        Falsch = RichtigkeitsfaktorNormFalsch
     End Enum
 
     Public Function ZallarelLizenzen(ByRef i As Integer) As String

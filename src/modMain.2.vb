@@ -14,8 +14,6 @@ Partial Module modMain
     Public InfoZeilenIndex As Short
     Public InfoZeilenStatus, BeimAuswerten As Boolean
     Public HintergrundfarbeEVTL As Integer
-    Public FaktorAbfrage() As Short
-    Public Vokabeln() As VokabelnVar
 
 
     ''' <summary>

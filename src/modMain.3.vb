@@ -14,7 +14,6 @@ Partial Module modMain
     Public AnzahlProtokolleinträge As Long  'Enthält die derzeit ermittelte Anzahl der Einträge in der Datei
     Public AktuellerProtokolleintrag As Long 'Enthält den Index des gerade bearbeiteten Protokolleintrages
     Public ProtokollSpeicherort As String   'Enthält den Namen der zu verwendenden Protokolldatei
-    Public ProtokollEintrag() As ProtokollEintragVar 'Enthält die Werte eines Protokolleintrages
 #Enable Warning IDE1006 ' Benennungsstile
     ' ReSharper restore InconsistentNaming
 #End Region 'Konstanten
@@ -77,7 +76,7 @@ Partial Module modMain
                                 'Anzahl ergab sich beim Einlesen
                                 ProtokollFileEntries = 0
                                 If Not Zeile(0) = "" Then
-                                    AktuelleAnzahlVokabeln = 1
+                                    AnzahlProtokolleinträge = 1
                                 Else
                                     ' An empty first line in a version 1.0 file is skipped without
                                     ' being stored.
@@ -358,6 +357,53 @@ Partial Module modMain
             Exit Sub
         End Try
 
+    End Sub
+
+    ''' <summary>
+    ''' Saves a finished quiz of the given Abfrageart (0 text entry, 1 multiple choice): the protocol
+    ''' entry when at least 4 words were asked and the protocol has room, then the words of the
+    ''' lesson, or of every lesson of a multi-unit quiz.
+    ''' </summary>
+    Public Sub SpeichereAbfrage(ByVal Abfrageart As Integer)
+        ' Sessions with fewer than 4 answers never reach the log.
+        If AnzahlAbgefragte >= 4 Then
+            ' The log holds at most 2000 entries. Once it is full, this session is not
+            ' logged.
+            If 2000 >= AnzahlProtokolleinträge + 1 Then
+                AnzahlProtokolleinträge = AnzahlProtokolleinträge + 1
+                AktuellerProtokolleintrag = AnzahlProtokolleinträge
+                If Not MultiUnitAbfrage Then
+                    ProtokollEintrag(AktuellerProtokolleintrag).Lektion = frmVokabelTrainer.LB_Lektionen.Text
+                Else
+                    ProtokollEintrag(AktuellerProtokolleintrag).Lektion = "Multi Unit"
+                End If
+                ProtokollEintrag(AktuellerProtokolleintrag).Datum = AbfrageStart
+                ProtokollEintrag(AktuellerProtokolleintrag).AbgefragteBedeutung = My.Settings.VokabelAbfrageAbgefragteBedeutung
+                ProtokollEintrag(AktuellerProtokolleintrag).Nutzer = My.Settings.BenutzerName
+                ProtokollEintrag(AktuellerProtokolleintrag).ZeitGesamt = GesamtAbfrageDauer
+                ProtokollEintrag(AktuellerProtokolleintrag).Richtig = AnzahlRichtige
+                ProtokollEintrag(AktuellerProtokolleintrag).Abgefragt = AnzahlAbgefragte
+                ProtokollEintrag(AktuellerProtokolleintrag).Prozent = Prozent
+                ProtokollEintrag(AktuellerProtokolleintrag).Note = Notengebung(Prozent, Abfrageart)
+                ProtokollEintrag(AktuellerProtokolleintrag).Sprache = frmVokabelTrainer.LB_Sprachen.Text
+                ProtokollEintrag(AktuellerProtokolleintrag).Abfrageart = Abfrageart
+                ProtokollEintrag(AnzahlProtokolleinträge).sVok = ZeitProVokabel
+                SchreibeProtokoll()
+            Else
+                MsgBox("Die Abfrage konnte nicht in das Protokoll eingetragen werden! Das Protokoll enthält bereits die maximale Anzahl von " & CStr(2000) & " Einträgen. Setzen Sie das Protokoll zurück, damit die Abfragen wieder gespeichert werden können.", MsgBoxStyle.Critical, "Protokoll")
+            End If
+        End If
+        If Not MultiUnitAbfrage Then
+            SchreibeVokabeln()
+        Else
+            ' Multi-unit words are written back only if something was answered. They are
+            ' always reloaded, and multi-unit mode then ends.
+            If AnzahlAbgefragteKomplett > 0 Then 'z.B. Zeitbegrenzung
+                SchreibeMultiUnitVokabeln()
+            End If
+            LeseVokabeln()
+            MultiUnitAbfrage = False
+        End If
     End Sub
 #End Region ' Protokoll
 

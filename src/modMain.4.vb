@@ -28,9 +28,7 @@ Partial Module modMain
     ''' <summary>
     ''' Lessons are used from index 1 to AnzahlMLektionen.
     ''' </summary>
-    Public MLektion() As MLektionVar
 
-    Public Gefunden() As GefundenVar
 
 #End Region
 #Region "Helper functions"

@@ -66,7 +66,7 @@ Partial Module modMain
 
         'Datei oeffnen und Inhalt auslesen
 
-        If modOptionen.FileExists(SprachDateiName) And SprachName <> "" Then
+        If modMain.FileExists(SprachDateiName) And SprachName <> "" Then
             ' Encoding.Default applies only when the file has no byte-order mark. SchreibeSprache
             ' writes UTF-16 with a mark, so its own files are read as Unicode.
             SprachDatei = New FileIO.TextFieldParser(SprachDateiName, System.Text.Encoding.Default)
@@ -253,7 +253,7 @@ Partial Module modMain
 
         SchreibeSprache = 1 'Result Variable
         ' A read-only file is reported and left untouched. A missing file is created below.
-        If modOptionen.FileExists(SprachDateiName) Then 'Datei bereits vorhanden
+        If modMain.FileExists(SprachDateiName) Then 'Datei bereits vorhanden
             If Schreibschutz(SprachDateiName) Then
                 System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default 'Mauszeiger zurücksetzen
                 frmVokabelTrainer.slIcon.Image = Nothing

@@ -10,7 +10,6 @@ Partial Module modMain
 
 #Region "General Variables and Constants"
 
-    Public Const NichtErlaubtInDateinamen As String = "\/:*?""<>|"    ' Diese Zeichen sind in Datei- / Ordnernamen nicht erlaubt
 
     ' -- Lektionsdaten --   
     Public Const LektionsInfoAbfrageNochNie As String = "Lektion wurde noch nicht abgefragt"

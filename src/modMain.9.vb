@@ -2,7 +2,6 @@
 Imports System.Data.OleDb
 Imports System.Threading
 Imports System.Runtime.InteropServices
-Imports ObneZo.My.Excel9.Interop
 #End Region 'Imports
 
 Partial Module modMain

@@ -8,20 +8,17 @@ Partial Module modMain
 
     Public Const ProgrammName As String = "ObneZo"
     Public Const ProgrammNameKurz As String = "iTrainer"
-    Public Const ProgrammVersion As String = "50.0"
     ''' <summary>
     ''' This repeats ProgrammName and ProgrammVersion as a literal. Update it whenever either one
     ''' changes.
     ''' </summary>
     Public Const ProgrammBezeichnung As String = "ObneZo 50.0"
-    Public Const ProgrammMutex As String = "iTrainerMutex"
 
     Public Const SprFileVersion As String = "V 3.1"
     Public Const LekFileVersion As String = "V 3.1"
     Public Const PrkFileVersion As String = "V 3.1"
 
     Public Const AppSpezialVersionsName As String = ""
-    Public Const AppStandardVersionsInfo As String = "Unbekannt"
 
 #If LSS = True Then
     ''' <summary>
@@ -44,7 +41,6 @@ Partial Module modMain
 #End If
 
     Public Const CopyrightKurz As String = "Copyright© 2010-2017 Zallarel"
-    Public Const Copyright As String = "Copyright© 2010-2017 Zallarel Lernprogramme GmbH"
     Public Const FirmenNameKurz As String = "Zallarel"
     Public Const FirmenName As String = "Zallarel Lernprogramme GmbH"
 
@@ -63,8 +59,6 @@ Partial Module modMain
 
     Public Const TitleRegWindow As String = "ObneZo Registrierung"
 
-    Public Const iTrainerTrennzeichen As String = "<<>>"
-    Public Const iTrainerTrennzeichenErsatz As String = "<>"
 
     ''' <summary>
     ''' 16 * 16 = 256.
@@ -128,7 +122,6 @@ Partial Module modMain
 
     Public Const DefaultKeyboardLayout As Integer = -1 'siehe: Help: KEYBOARD_LAYOUT_LIST
 
-    Public Const DefSettingAppSprache As String = "de"
 #If LSS = True Then
     Public Const DefSettingAppMaxVokabelnJeLektion As Short = 10000
 #Else
@@ -138,7 +131,6 @@ Partial Module modMain
     Public Const DefSettingLizenzAnzahlAufrufe As Short = 0
     Public Const DefSettingLizenzAnzahlTage As Short = 0
 
-    Public Const SprachDateiName As String = "SprachDatei.spr"
     Public Const ProtokollDateiName As String = "Protokoll.prk"
     Public Const HilfeDateiName As String = "Hilfe.chm"
 
@@ -149,7 +141,6 @@ Partial Module modMain
     Public Const mg228 As String = "Eine kostenlose technische Unterstützung von Zallarel gibt es für das Programm allerdings nicht. "
     Public Const mg229 As String = "Testen Sie unsere Lernprogramme für Deutsch, Mathematik, Englisch, Französisch und DaZ - an über 7000 Schulen erprobt! (Deren Vokabeln sind HIER alle enthalten!) "
     Public Const mg243 As String = ""
-    Public Const mg245 As String = "(c) Zallarel Lernprogramme GmbH, +49-000-0000000, info@lernverlag.example, https://www.lernverlag.example"
     Public Const mg246 As String = ""
     Public Const mg247 As String = ""
     Public Const mg384 As String = ""
@@ -212,57 +203,29 @@ Partial Module modMain
 #Region "Neue Datei-Versionen"
 
 #Region "Prk"
-    Public ProtokollFileVersion As String
-    Public ProtokollFileEntries As Long
 #End Region
 
 #Region "Spr"
-    Public SpracheName As String
-    Public SpracheFileVersion As String
-    Public SpracheHomeLanguage As String
-    Public SpracheHomeKeyboardLayoutID As Long
-    Public SpracheHomeIgnorierWörter As String
-    Public SpracheHomeIgnorierWörterVerwenden As Boolean
-    Public SpracheHomeIgnorierWörterAnzeigen As Boolean
-    Public SpracheForeignLanguage As String
-    Public SpracheForeignKeyboardLayoutID As Long
-    Public SpracheForeignIgnorierWörter As String
-    Public SpracheForeignIgnorierWörterVerwenden As Boolean
-    Public SpracheForeignIgnorierWörterAnzeigen As Boolean
-    Public SpracheAnnotationName As String
-    Public SpracheAnnotationKeyboardLayoutID As Long
-    Public SpracheSonderZeichen As String
-    Public SpracheSonderZeichenAnzeigen As Boolean
 #End Region
 
 #Region "Lek"
-    Public LektionFileVersion As String
-    Public LektionDatumErstellung As Date
-    Public LektionDatumLetztesEditieren As Date
-    Public LektionDatumLetzteAbfrage As Date
-    Public LektionDatumLetzteAbfrageShown As Date
-    Public LektionAutor As String
-    Public LektionAnmerkung As String
     Public LehrerPasswort As String
     Public LZKVerzeichnis As String
     Public LZKVerzeichnisIni As String
     Public VokabelQuellVerzeichnis As String
 #End Region
 
-    Public gesperrt As Boolean
     Public NUR_ANGEMELDETER_BENUTZER As Boolean
     Public FS_Name As String
     Public FS_Code As String
     Public FS_Datum As String
     Public FS_Quelle As String
     Public abgelaufen As Boolean
-    Public AnzahlMLektionen As Short
 
 #End Region
 
 #Region "LektionsInfoFeldArray"
 
-    Public Const LektionsInfoAbfrageNochNie As String = "Lektion wurde noch nicht abgefragt"
     Public Const LektionsInfoEditiertNochNie As String = "Lektion wurde noch nicht editiert"
     Public Const LektionsInfoAbfrageNochNieKurz As String = "-"
     Public Const LektionsInfoKeineVokabeln As String = "Keine Vokabeln vorhanden"
@@ -331,28 +294,13 @@ Partial Module modMain
     Public AnzahlRegistrierungsVersucheSeitStart As Integer
 #End Region
 
-    Public DNF_Lernstatus As Short
-    Public FND_Lernstatus As Short
 
-    Public DNFLerninfoID As Short
-    Public FNDLerninfoID As Short
 
-    Public DNF_Lerninfo As String
-    Public FND_Lerninfo As String
 
-    Public DNF_VokabelLernstatus As Short
-    Public FND_VokabelLernstatus As Short
 
-    Public DNFVokabelLerninfoID As Short
-    Public FNDVokabelLerninfoID As Short
 
-    Public DNF_VokabelLerninfo As String
-    Public FND_VokabelLerninfo As String
 
 #Region "Abfrage"
-    Public AktuelleAnzahlVokabeln As Short
-    Public AnzahlGespeicherteVokabeln As Short
-    Public AktuelleVokabel As Short
     Public AbfrageAntwort As String
     Public AbfrageAntwortX As String
     Public AnzahlRichtige As Short
@@ -360,8 +308,6 @@ Partial Module modMain
     Public AnzahlFalsche As Short
     Public AnzahlAbgefragte As Short
     Public AnzahlAbgefragteKomplett As Integer 'Inklusive Wiederholung
-    Public Note As Short
-    Public Prozent As Short
     Public AbfrageStunden, AbfrageMinuten, AbfrageSekunden As Short
     Public AbfrageGebrauchteZeit As Date
     Public TimerIndex As Boolean
@@ -383,32 +329,18 @@ Partial Module modMain
 #End Region
 
 #Region "LizenzMeldungsVariable"
-    Public DLL_Lizenz_Zeile As String
-    Public LizenzMeldungLang, LizenzQuelle, LizenzArt As String
-    Public xLizenz As String
-    Public noch_tage As Integer
-    Public IstDemo As Boolean
     Public IstEL As Boolean
-    Public IstSL As Boolean
-    Public NURSCHUELER As Boolean
     Public PfadBenutzerProgramData As String
 #End Region
 
     Public sAppDataPath As String
     Public sTempPath As String
 
-    Public InfoZeilenIndex As Short
-    Public InfoZeilenStatus As Boolean
 
-    Public AppPath As String
-    Public UserPath As String
     Public Ändern As Boolean
     Public StartedByDisplay As Boolean
-    Public BeimAuswerten As Boolean
-    Public HilfeSpeicherort As String
     Public CanceledRequest As Boolean
 
-    Public AktuelleLektion As String
     Public AktuelleSprache As String
     Public AktuelleSprachDatei As String
     Public LektionAusgewählt As Boolean
@@ -416,13 +348,10 @@ Partial Module modMain
 
     Public LektionDefiniert As Boolean
 
-    Public DateAndTimeLastStart As String
 
     Public ITInfoActID As Integer
 
-    Public VokabelAbgefragteBedeutungIstFremdsprache As Boolean
 
-    Public MultiUnitAbfrage As Boolean
 
     Public IstLehrerModus As Boolean = False
     Public GeladenerBenutzer As String = ""
@@ -433,25 +362,11 @@ Partial Module modMain
 
     Public MyHelpProvider As New HelpProvider()
 
-    ''' <summary>
-    ''' The fonts are created once, when the module is first used. A later change to
-    ''' AppStandardSchriftart does not affect them.
-    ''' </summary>
-    Public FontNormal As New Font(My.Settings.AppStandardSchriftart, 10.0F, FontStyle.Regular)
-    Public FontNormalB As New Font(My.Settings.AppStandardSchriftart, 10.0F, FontStyle.Bold)
-    Public FontNormalU As New Font(My.Settings.AppStandardSchriftart, 10.0F, FontStyle.Underline)
-    Public FontSmall As New Font(My.Settings.AppStandardSchriftart, 9.0F, FontStyle.Regular)
-    Public FontSmallB As New Font(My.Settings.AppStandardSchriftart, 9.0F, FontStyle.Bold)
-    Public FontSmallU As New Font(My.Settings.AppStandardSchriftart, 9.0F, FontStyle.Underline)
-    Public FontSonderzeichen As New Font(My.Settings.AppStandardSchriftart, 8.0F, FontStyle.Regular)
 
     Public SZFenster As Form
-    Public HintergrundfarbeEVTL As Integer
     Public SonderzeichenWerdenAngezeigt As Boolean
 
     'Sonder varaiablen:
-    Public AnzahlGefundene As Short
-    Public ZuVieleVokabeln As Boolean
     Public GesamtAbfrageDauer As Date
 
     Public Sub GetAppPath()
@@ -664,12 +579,6 @@ L0:
 #Region "RouteWindows"
 
     ''' <summary>
-    ''' After ReleaseCapture, sending WM_NCLBUTTONDOWN with HTCAPTION makes Windows move a window as
-    ''' if its title bar were being dragged.
-    ''' </summary>
-    Public Declare Function SendMessage Lib "user32" Alias "SendMessageA" (ByVal hWnd As Integer, ByVal wMsg As Integer, ByVal wParam As Integer, ByRef lParam As Integer) As Integer
-    Public Declare Function ReleaseCapture Lib "user32" () As Integer
-    ''' <summary>
     ''' The S suffix makes &amp;HA1 a Short literal.
     ''' </summary>
     Public Const WM_NCLBUTTONDOWN As Short = &HA1S
@@ -679,26 +588,20 @@ L0:
 #End Region
 
     Private Declare Function SetCursorPos Lib "user32" (ByVal X As Integer, ByVal Y As Integer) As Integer
-    Private Declare Function GetCursorPos Lib "user32" (ByRef lpPoint As POINTAPI) As Integer
 
     Private Declare Function CreateMutex Lib "kernel32" Alias "CreateMutexA" _
         (ByVal lpMutexAttributes As Integer, ByVal bInitialOwner As Integer, ByVal lpName As String) As Integer
-    Public Declare Function GetPrivateProfileString Lib "kernel32.dll" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
     ''' <summary>
     ''' Indices run from 0 to MaxAnzahlProtokolleinträge + 1, which is 2002 slots.
     ''' </summary>
     Public ProtokollEintrag(MaxAnzahlProtokolleinträge + 1) As ProtokollEintragVar
-    Public AnzahlProtokolleinträge As Long
-    Public AktuellerProtokolleintrag As Long
-    Public ProtokollSpeicherort As String
 
 #Region "VokabelTauschbörse"
 
     Public VokabelTauschbörse(MaxVokabelTauschbörseEinträge + 1) As VokabelTauschbörseVar
     Public Const ConstNormaleAbfrage As Short = 0
     Public Const ConstMCAbfrage As Short = 1
-    Public AnzahlVokabelTauschbörsenEinträge As Short
 #End Region
 
 #Region "CopyVokabel"
@@ -717,9 +620,7 @@ L0:
 
 #Region "DLL API Share"
 
-Private Const CSIDL_FLAG_DONT_VERIFY As Long = &H4000      ' // combine with CSIDL_ value to force create on SHGetFolderLocation()
 Private Const CSIDL_FLAG_MASK As Long = &HFF00         ' // mask for all possible flag values
-Private Const CSIDL_FLAG_CREATE As Long = &H8000
 Private Const SHGFP_TYPE_CURRENT As Long = 0
 Private Const SHGFP_TYPE_DEFAULT As Long = 1
 ''' <summary>
@@ -728,11 +629,9 @@ Private Const SHGFP_TYPE_DEFAULT As Long = 1
 Private Const MAX_PATH As Long = 260
 Private Const S_OK As Long = 0
 Private Const S_FALSE As Long = 1
-Private Const E_INVALIDARG As Long = &H80070057
 
 #End Region
 
-    Private Declare Function SHGetFolderPath Lib "shfolder" Alias "SHGetFolderPathA" (ByVal hWndOwner As Long, ByVal Folder As Long, ByVal hToken As Long, ByVal Flags As Long, ByVal strPath As String) As Long
 
 #End Region
 
