@@ -31,7 +31,7 @@ Public Class frmBenutzerAuswahl2
         Dim Namen As New List(Of String)
 
         For Each datei In FileList
-            FileName = datei.ToString
+            FileName = datei.Name
             ' Drops the four-character extension, so "abc.ovb" becomes "abc".
             FileName = Mid(FileName, 1, Len(FileName) - 4)
             Namen.Add(FileName)
