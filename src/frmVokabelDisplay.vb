@@ -386,9 +386,9 @@ ErrorHandler:
             If VokabelAnzeige.SelectedRows.Count > 1 Then VTIMsgBoxResult = CType(MsgBox("Sollen die ausgewählten Vokabeln wirklich endgültig gelöscht werden?", CType(MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, MsgBoxStyle), "Vokabeln löschen?"), MsgBoxResult) Else VTIMsgBoxResult = CType(MsgBox("Soll die ausgewählte Vokabel wirklich endgültig gelöscht werden?", CType(MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, MsgBoxStyle), "Vokabel löschen?"), MsgBoxResult)
             If VTIMsgBoxResult = MsgBoxResult.Yes Then
                 Dim Zähler As Integer
-                ' The grid is not rebuilt inside this loop. Each selected row index is passed to
-                ' VokabelEntfernen as it was before any removal.
-                For Zähler = 0 To VokabelAnzeige.Rows.Count - 1
+                ' The grid is not rebuilt inside this loop. It runs from the last row up, so each
+                ' removal moves only words below it and every selected row still names its word.
+                For Zähler = VokabelAnzeige.Rows.Count - 1 To 0 Step -1
                     If VokabelAnzeige.Rows(Zähler).Selected Then
                         AktuelleVokabel = CShort(Zähler + 1)
                         modMain.VokabelEntfernen()

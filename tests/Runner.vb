@@ -27,6 +27,7 @@ Module Runner
 
     ' A fresh user, logged in through the login dialog; returns the user folder.
     Function LoginAs(ByVal Name As String) As String
+        If Directory.Exists(PfadBenutzerProgramData & Name & ".ovb") Then Directory.Delete(PfadBenutzerProgramData & Name & ".ovb", True)
         MyProject.Forms.frmLogin.Dispose()
         Dim Login = MyProject.Forms.frmLogin
         Login.Show()
@@ -35,9 +36,47 @@ Module Runner
         Return UserPath
     End Function
 
+    ' A language and a lesson made through the program's dialogs, the lesson holding Wörter
+    ' ("fremd=heimisch"), saved and selected in the main window.
+    Sub MakeLesson(ByVal Sprache As String, ByVal Lektion As String, ByVal ParamArray Wörter As String())
+        Dim Haupt = MyProject.Forms.frmVokabelTrainer
+        If Not Haupt.LB_Sprachen.Items.Contains(Sprache) Then
+            MyProject.Forms.frmSpracheErstellen.Dispose()
+            MyProject.Forms.frmSpracheErstellen.Show()
+            MyProject.Forms.frmSpracheErstellen.Sprachenname_Feld.Text = Sprache
+            MyProject.Forms.frmSpracheErstellen.OK.PerformClick()
+        End If
+        Haupt.LB_Sprachen.SelectedItem = Sprache
+        MyProject.Forms.frmLektionErstellen.Dispose()
+        MyProject.Forms.frmLektionErstellen.Show()
+        MyProject.Forms.frmLektionErstellen.Lektionsname_Feld.Text = Lektion
+        MyProject.Forms.frmLektionErstellen.OK.PerformClick()
+        Haupt.LB_Lektionen.SelectedItem = Lektion
+        For Each Wort In Wörter
+            VokabelEinfügen(Wort.Split("="c)(0), Wort.Split("="c)(1), "")
+        Next
+        SchreibeVokabeln()
+    End Sub
+
+    ' The words of a lesson file, foreign side, in file order.
+    Function WordsIn(ByVal Lektion As String) As String
+        LeseVokabeln()
+        Return String.Join(",", Enumerable.Range(1, AktuelleAnzahlVokabeln).Select(Function(i) Vokabeln(i).Fremdsprache))
+    End Function
+
+    ' Answers the next message box with Yes.
+    Sub AnswerYes()
+        WhenDialogOpens(Sub()
+                            For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                If F.GetType().Name = "MessageBoxForm" Then F.DialogResult = DialogResult.Yes
+                            Next
+                        End Sub)
+    End Sub
+
     Function Main() As Integer
         StartTests.Register()
         LoginTests.Register()
+        WordListTests.Register()
         Dim Passed, Failed As Integer
         For Each T In Tests
             Try

@@ -1,0 +1,25 @@
+Imports ObneZo
+Imports ObneZo.My
+
+Module WordListTests
+
+    Sub Register()
+        ' Rows 2 and 4 of five selected and deleted leave words 1, 3 and 5, in the list and in
+        ' the lesson file.
+        Add("word list: delete two selected rows", Sub()
+            LoginAs("Test_Liste")
+            MakeLesson("Englisch", "Fünf", "one=eins", "two=zwei", "three=drei", "four=vier", "five=fünf")
+            Dim Liste = MyProject.Forms.frmVokabelDisplay
+            Liste.Show()
+            Liste.VokabelAnzeige.ClearSelection()
+            Liste.VokabelAnzeige.Rows(1).Selected = True
+            Liste.VokabelAnzeige.Rows(3).Selected = True
+            AnswerYes()
+            Liste.mnuKontextVokabelnLöschen_Click(Nothing, EventArgs.Empty)
+            Check(Liste.VokabelAnzeige.Rows.Count = 3, "rows " & Liste.VokabelAnzeige.Rows.Count)
+            Liste.Close()
+            Check(WordsIn("Fünf") = "one,three,five", WordsIn("Fünf"))
+        End Sub)
+    End Sub
+
+End Module
