@@ -87,7 +87,8 @@ Partial Class frmVokabelTrainer
             Dim funktion As System.Diagnostics.Process = New System.Diagnostics.Process
 
             funktion.StartInfo.FileName = PfadImport
-            funktion.StartInfo.Arguments = My.Settings.BenutzerPfad
+            ' Quoted, so a path with spaces or backslashes arrives as one argument.
+            funktion.StartInfo.Arguments = Chr(34) & My.Settings.BenutzerPfad & Chr(34)
 
             funktion.Start()
 

@@ -77,6 +77,7 @@ Module Runner
         StartTests.Register()
         LoginTests.Register()
         WordListTests.Register()
+        ImportTests.Register()
         Dim Passed, Failed As Integer
         For Each T In Tests
             Try

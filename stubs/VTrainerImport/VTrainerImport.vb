@@ -7,9 +7,10 @@ Imports System.IO
 Module VTrainerImport
 
     Sub Main(ByVal Args As String())
-        Dim Programmordner As String = AppDomain.CurrentDomain.BaseDirectory
-        ' The caller passes the path unquoted, so a path with spaces arrives in pieces.
-        Dim Benutzerordner As String = Path.Combine(Programmordner, String.Join(" ", Args))
+        ' The caller names this program with a backslash before its file name, which Mono keeps
+        ' in the path of the program.
+        Dim Programmordner As String = Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location.Replace("\"c, Path.DirectorySeparatorChar))
+        Dim Benutzerordner As String = If(Args.Length > 0, Path.Combine(Programmordner, Args(0)), "")
         Dim Quelle As String = Path.Combine(Programmordner, "VokabeldateienOriginal")
         Dim Ini As String = Path.Combine(Programmordner, "netzwerk.ini")
         If File.Exists(Ini) Then
@@ -19,7 +20,7 @@ Module VTrainerImport
                 End If
             Next
         End If
-        If Args.Length = 0 OrElse Not Directory.Exists(Quelle) OrElse Not Directory.Exists(Benutzerordner) Then Return
+        If Not Directory.Exists(Quelle) OrElse Not Directory.Exists(Benutzerordner) Then Return
 
         For Each Sprache As String In Directory.GetDirectories(Quelle, "*.spr")
             Dim Ziel As String = Path.Combine(Benutzerordner, Path.GetFileName(Sprache))
