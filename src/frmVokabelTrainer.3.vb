@@ -398,6 +398,8 @@ Partial Friend Class frmVokabelTrainer
 
 
         Call AktualisiereSprachen(True, True)
+        ' The saved query direction (1 to 3) checks its button.
+        CType(fraAbfrage2.Controls("_AbgefragteBedeutung_" & (My.Settings.VokabelAbfrageAbgefragteBedeutung - 1)), RadioButton).Checked = True
 
         Ändern = False
 

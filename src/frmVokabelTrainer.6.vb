@@ -107,6 +107,8 @@ Partial Class frmVokabelTrainer
     ''' button 0, 1 or 2. If no button is checked, the setting stays as it was.
     ''' </summary>
     Private Sub _AbgefragteBedeutung_0_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _AbgefragteBedeutung_0.CheckedChanged
+        ' The designer's default check must not overwrite the saved direction.
+        If IsInitializing Then Exit Sub
         If _AbgefragteBedeutung_0.Checked Then
             My.Settings.VokabelAbfrageAbgefragteBedeutung = 1
         ElseIf _AbgefragteBedeutung_1.Checked Then
@@ -121,6 +123,7 @@ Partial Class frmVokabelTrainer
     End Sub
 
     Private Sub _AbgefragteBedeutung_1_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _AbgefragteBedeutung_1.CheckedChanged
+        If IsInitializing Then Exit Sub
         If _AbgefragteBedeutung_0.Checked Then
             My.Settings.VokabelAbfrageAbgefragteBedeutung = 1
         ElseIf _AbgefragteBedeutung_1.Checked Then
@@ -131,6 +134,7 @@ Partial Class frmVokabelTrainer
     End Sub
 
     Private Sub _AbgefragteBedeutung_2_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles _AbgefragteBedeutung_2.CheckedChanged
+        If IsInitializing Then Exit Sub
         If _AbgefragteBedeutung_0.Checked Then
             My.Settings.VokabelAbfrageAbgefragteBedeutung = 1
         ElseIf _AbgefragteBedeutung_1.Checked Then

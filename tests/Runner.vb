@@ -64,7 +64,7 @@ Module Runner
         Return String.Join(",", Enumerable.Range(1, AktuelleAnzahlVokabeln).Select(Function(i) Vokabeln(i).Fremdsprache))
     End Function
 
-    ' Answers the next message box with Yes.
+    ' Answers the next message box with Yes (or OK).
     Sub AnswerYes()
         WhenDialogOpens(Sub()
                             For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
@@ -78,6 +78,7 @@ Module Runner
         LoginTests.Register()
         WordListTests.Register()
         ImportTests.Register()
+        QuizTests.Register()
         Dim Passed, Failed As Integer
         For Each T In Tests
             Try
