@@ -159,10 +159,13 @@ Namespace My.Excel9.Interop
     Public Class Range
         Private ReadOnly Bereich As IXLRange
         Private ReadOnly Spalte As IXLColumn
+        ' A whole column is styled as a column, not cell by cell.
+        Private ReadOnly Stil As IXLStyle
 
         Friend Sub New(ByVal Bereich As IXLRange, ByVal Spalte As IXLColumn)
             Me.Bereich = Bereich
             Me.Spalte = Spalte
+            Stil = If(Spalte Is Nothing, Bereich.Style, Spalte.Style)
         End Sub
 
         ' The value of the first cell: text or number, Nothing when the cell is empty.
@@ -179,7 +182,7 @@ Namespace My.Excel9.Interop
 
         Public ReadOnly Property Font As RangeFont
             Get
-                Return New RangeFont(Bereich)
+                Return New RangeFont(Stil)
             End Get
         End Property
 
@@ -194,10 +197,10 @@ Namespace My.Excel9.Interop
 
         Public Property NumberFormat As String
             Get
-                Return Bereich.Style.NumberFormat.Format
+                Return Stil.NumberFormat.Format
             End Get
             Set(ByVal v As String)
-                Bereich.Style.NumberFormat.Format = v
+                Stil.NumberFormat.Format = v
             End Set
         End Property
 
@@ -205,9 +208,9 @@ Namespace My.Excel9.Interop
         Public WriteOnly Property HorizontalAlignment As Integer
             Set(ByVal v As Integer)
                 Select Case v
-                    Case -4131 : Bereich.Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Left
-                    Case -4152 : Bereich.Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Right
-                    Case -4108 : Bereich.Style.Alignment.Horizontal = XLAlignmentHorizontalValues.Center
+                    Case -4131 : Stil.Alignment.Horizontal = XLAlignmentHorizontalValues.Left
+                    Case -4152 : Stil.Alignment.Horizontal = XLAlignmentHorizontalValues.Right
+                    Case -4108 : Stil.Alignment.Horizontal = XLAlignmentHorizontalValues.Center
                 End Select
             End Set
         End Property
@@ -216,47 +219,47 @@ Namespace My.Excel9.Interop
         Public WriteOnly Property VerticalAlignment As Integer
             Set(ByVal v As Integer)
                 Select Case v
-                    Case -4107 : Bereich.Style.Alignment.Vertical = XLAlignmentVerticalValues.Bottom
-                    Case -4160 : Bereich.Style.Alignment.Vertical = XLAlignmentVerticalValues.Top
-                    Case -4108 : Bereich.Style.Alignment.Vertical = XLAlignmentVerticalValues.Center
+                    Case -4107 : Stil.Alignment.Vertical = XLAlignmentVerticalValues.Bottom
+                    Case -4160 : Stil.Alignment.Vertical = XLAlignmentVerticalValues.Top
+                    Case -4108 : Stil.Alignment.Vertical = XLAlignmentVerticalValues.Center
                 End Select
             End Set
         End Property
 
         Public WriteOnly Property WrapText As Boolean
             Set(ByVal v As Boolean)
-                Bereich.Style.Alignment.WrapText = v
+                Stil.Alignment.WrapText = v
             End Set
         End Property
 
         Public WriteOnly Property Orientation As Integer
             Set(ByVal v As Integer)
-                Bereich.Style.Alignment.TextRotation = v
+                Stil.Alignment.TextRotation = v
             End Set
         End Property
 
         Public WriteOnly Property AddIndent As Boolean
             Set(ByVal v As Boolean)
-                Bereich.Style.Alignment.RelativeIndent = If(v, 1, 0)
+                Stil.Alignment.RelativeIndent = If(v, 1, 0)
             End Set
         End Property
 
         Public WriteOnly Property IndentLevel As Integer
             Set(ByVal v As Integer)
-                Bereich.Style.Alignment.Indent = v
+                Stil.Alignment.Indent = v
             End Set
         End Property
 
         Public WriteOnly Property ShrinkToFit As Boolean
             Set(ByVal v As Boolean)
-                Bereich.Style.Alignment.ShrinkToFit = v
+                Stil.Alignment.ShrinkToFit = v
             End Set
         End Property
 
         ' xlContext (-5002) reads in the text's own direction.
         Public WriteOnly Property ReadingOrder As Integer
             Set(ByVal v As Integer)
-                Bereich.Style.Alignment.ReadingOrder = If(v = -5002, XLAlignmentReadingOrderValues.ContextDependent, If(v = -5004, XLAlignmentReadingOrderValues.RightToLeft, XLAlignmentReadingOrderValues.LeftToRight))
+                Stil.Alignment.ReadingOrder = If(v = -5002, XLAlignmentReadingOrderValues.ContextDependent, If(v = -5004, XLAlignmentReadingOrderValues.RightToLeft, XLAlignmentReadingOrderValues.LeftToRight))
             End Set
         End Property
 
@@ -268,18 +271,18 @@ Namespace My.Excel9.Interop
     End Class
 
     Public Class RangeFont
-        Private ReadOnly Bereich As IXLRange
+        Private ReadOnly Stil As IXLStyle
 
-        Friend Sub New(ByVal Bereich As IXLRange)
-            Me.Bereich = Bereich
+        Friend Sub New(ByVal Stil As IXLStyle)
+            Me.Stil = Stil
         End Sub
 
         Public Property Bold As Boolean
             Get
-                Return Bereich.Style.Font.Bold
+                Return Stil.Font.Bold
             End Get
             Set(ByVal v As Boolean)
-                Bereich.Style.Font.Bold = v
+                Stil.Font.Bold = v
             End Set
         End Property
     End Class

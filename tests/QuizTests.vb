@@ -55,7 +55,6 @@ Module QuizTests
             LeseVokabeln()
             AsIfAsked(4, 4)
             AnzahlProtokolleinträge = 2000
-            AnswerYes()
             SpeichereAbfrage(0)
             Check(AnzahlProtokolleinträge = 2000, "still full")
             Check(Protokolleinträge() = 1, "file unchanged")

@@ -64,21 +64,21 @@ Module Runner
         Return String.Join(",", Enumerable.Range(1, AktuelleAnzahlVokabeln).Select(Function(i) Vokabeln(i).Fremdsprache))
     End Function
 
-    ' Answers the next message box with Yes (or OK).
-    Sub AnswerYes()
-        WhenDialogOpens(Sub()
-                            For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                If F.GetType().Name = "MessageBoxForm" Then F.DialogResult = DialogResult.Yes
-                            Next
-                        End Sub)
-    End Sub
-
     Function Main() As Integer
+        ' Every message box is answered with Yes (OK) as soon as it shows.
+        Dim Antworter As New Timer With {.Interval = 300}
+        AddHandler Antworter.Tick, Sub()
+                                       For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                           If F.GetType().Name = "MessageBoxForm" Then F.DialogResult = DialogResult.Yes
+                                       Next
+                                   End Sub
+        Antworter.Start()
         StartTests.Register()
         LoginTests.Register()
         WordListTests.Register()
         ImportTests.Register()
         QuizTests.Register()
+        ExcelTests.Register()
         Dim Passed, Failed As Integer
         For Each T In Tests
             Try

@@ -14,7 +14,6 @@ Module WordListTests
             Liste.VokabelAnzeige.ClearSelection()
             Liste.VokabelAnzeige.Rows(1).Selected = True
             Liste.VokabelAnzeige.Rows(3).Selected = True
-            AnswerYes()
             Liste.mnuKontextVokabelnLöschen_Click(Nothing, EventArgs.Empty)
             Check(Liste.VokabelAnzeige.Rows.Count = 3, "rows " & Liste.VokabelAnzeige.Rows.Count)
             Liste.Close()
