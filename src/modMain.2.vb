@@ -22,14 +22,30 @@ Partial Module modMain
     ''' </summary>
     Public Sub DruckerRänderSetzen(ByVal ePage As PrintPageEventArgs, ByVal RRight As Short, ByVal RLeft As Short, ByVal RBottom As Short, ByVal RTop As Short)
         Dim DrMinRechts As Short
+        ' Mono's printer graphics draw in points, not in the hundredths of an inch that the page
+        ' bounds and margins use, so they are scaled to match.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            ePage.Graphics.ResetTransform()
+            ePage.Graphics.ScaleTransform(0.72F, 0.72F)
+            ' Mono also leaves the page bounds unturned in landscape.
+            If ePage.PageSettings.Landscape And ePage.PageBounds.Height > ePage.PageBounds.Width Then
+                GetType(PrintPageEventArgs).GetField("pageBounds", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(ePage, New Rectangle(0, 0, ePage.PageBounds.Height, ePage.PageBounds.Width))
+            End If
+        End If
+        ' A printer that reports no printable area (as under Mono) prints on the whole page, whose
+        ' bounds are rotated in landscape while the printable area is not.
+        Dim Druckbereich As RectangleF = ePage.PageSettings.PrintableArea
+        If Druckbereich.IsEmpty Then
+            If ePage.PageSettings.Landscape Then Druckbereich = New RectangleF(0, 0, ePage.PageBounds.Height, ePage.PageBounds.Width) Else Druckbereich = New RectangleF(0, 0, ePage.PageBounds.Width, ePage.PageBounds.Height)
+        End If
         If Not ePage.PageSettings.Landscape Then 'Randeinstellungen für das Anwendungsformat (Hochformat = Portrait) 
             ' The right minimum is page width minus printable width minus the hard margin. For
             ' example, 850 − 800 − 20 = 30.
-            DrMinRechts = CShort((ePage.PageBounds.Width - ePage.PageSettings.PrintableArea.Width - ePage.PageSettings.HardMarginX))
+            DrMinRechts = CShort((ePage.PageBounds.Width - Druckbereich.Width - ePage.PageSettings.HardMarginX))
         Else
             ' In landscape the code takes the printable height and HardMarginY for the horizontal
             ' edge, treating the printable area as unrotated.
-            DrMinRechts = CShort((ePage.PageBounds.Width - ePage.PageSettings.PrintableArea.Height - ePage.PageSettings.HardMarginY))
+            DrMinRechts = CShort((ePage.PageBounds.Width - Druckbereich.Height - ePage.PageSettings.HardMarginY))
         End If
         If RRight > DrMinRechts Then
             ePage.PageSettings.Margins.Right = CInt(RRight)
@@ -47,9 +63,9 @@ Partial Module modMain
             ePage.PageSettings.Margins.Left = CInt(DrMinRechts)
         End If
         If Not ePage.PageSettings.Landscape Then
-            DrMinRechts = CShort((ePage.PageBounds.Height - ePage.PageSettings.PrintableArea.Height - ePage.PageSettings.HardMarginY))
+            DrMinRechts = CShort((ePage.PageBounds.Height - Druckbereich.Height - ePage.PageSettings.HardMarginY))
         Else
-            DrMinRechts = CShort((ePage.PageBounds.Height - ePage.PageSettings.PrintableArea.Width - ePage.PageSettings.HardMarginX))
+            DrMinRechts = CShort((ePage.PageBounds.Height - Druckbereich.Width - ePage.PageSettings.HardMarginX))
         End If
         If RBottom > DrMinRechts Then
             ePage.PageSettings.Margins.Bottom = CInt(RBottom)

@@ -79,6 +79,7 @@ Module Runner
         ImportTests.Register()
         QuizTests.Register()
         ExcelTests.Register()
+        PrintTests.Register()
         Dim Passed, Failed As Integer
         For Each T In Tests
             Try
@@ -94,6 +95,10 @@ Module Runner
             Directory.Delete(Ordner, True)
         Next
         Console.WriteLine(Passed & " passed, " & Failed & " failed")
+        ' The windows are closed here, not left to the finalizers at exit.
+        For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            F.Dispose()
+        Next
         Return If(Failed = 0, 0, 1)
     End Function
 
