@@ -95,7 +95,12 @@ Module Runner
             Directory.Delete(Ordner, True)
         Next
         Console.WriteLine(Passed & " passed, " & Failed & " failed")
-        ' The windows are closed here, not left to the finalizers at exit.
+        ' The windows, the default instances among them, are disposed here, not left to the
+        ' finalizers at exit.
+        For Each Feld In MyProject.Forms.GetType().GetFields(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance)
+            Dim F = TryCast(Feld.GetValue(MyProject.Forms), Form)
+            If F IsNot Nothing Then F.Dispose()
+        Next
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
             F.Dispose()
         Next
