@@ -489,6 +489,12 @@ Partial Friend Class frmVokabelTrainer
         mnuVokabeltrainer.Visible = True
         ToolStripMain.Visible = True
         StatusStrip.Visible = True
+        ' Mono's tool strip panel stays one row high, which hides the menu and the toolbar; it is
+        ' given the height of both rows there.
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then
+            ToolStripContainer.TopToolStripPanel.AutoSize = False
+            ToolStripContainer.TopToolStripPanel.Height = mnuVokabeltrainer.Height + ToolStripMain.Height + 4
+        End If
 
         Dim Argument As String
         For Each Argument In My.Application.CommandLineArgs
