@@ -43,12 +43,12 @@ Partial Class frmLogin
         '
         Me.Benutzer.Location = New System.Drawing.Point(15, 35)
         Me.Benutzer.Name = "Benutzer"
-        Me.Benutzer.Size = New System.Drawing.Size(300, 21)
+        Me.Benutzer.Size = New System.Drawing.Size(340, 21)
         Me.Benutzer.TabIndex = 1
         '
         'OK_Button
         '
-        Me.OK_Button.Location = New System.Drawing.Point(159, 72)
+        Me.OK_Button.Location = New System.Drawing.Point(199, 72)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(75, 23)
         Me.OK_Button.TabIndex = 2
@@ -57,7 +57,7 @@ Partial Class frmLogin
         'Cancel_Button
         '
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Location = New System.Drawing.Point(240, 72)
+        Me.Cancel_Button.Location = New System.Drawing.Point(280, 72)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(75, 23)
         Me.Cancel_Button.TabIndex = 3
@@ -73,7 +73,7 @@ Partial Class frmLogin
         '
         'FSButton
         '
-        Me.FSButton.Location = New System.Drawing.Point(170, 110)
+        Me.FSButton.Location = New System.Drawing.Point(210, 110)
         Me.FSButton.Name = "FSButton"
         Me.FSButton.Size = New System.Drawing.Size(145, 23)
         Me.FSButton.TabIndex = 5
@@ -83,7 +83,7 @@ Partial Class frmLogin
         '
         Me.AcceptButton = Me.OK_Button
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(330, 148)
+        Me.ClientSize = New System.Drawing.Size(370, 148)
         Me.Controls.Add(Me.FSButton)
         Me.Controls.Add(Me.ButtonLehremodus)
         Me.Controls.Add(Me.Cancel_Button)
