@@ -22,47 +22,105 @@ Module QuizTests
         Return AnzahlProtokolleinträge
     End Function
 
+    ' Runs Starten and plays the quiz with Zug (called with 0, 1, 2, ... while it returns True;
+    ' it posts its clicks, so each modal window opens outside the timer), acknowledging the
+    ' correction window; Ergebnis gets "asked/wrong/percent" from the result
+    ' window, which is then closed.
+    Sub Spiele(ByVal Starten As Action, ByVal Zug As Func(Of Integer, Boolean), ByRef Ergebnis As String)
+        Dim Nummer = 0
+        Dim Gelesen As String = ""
+        Dim T As New Timer With {.Interval = 250}
+        AddHandler T.Tick, Sub()
+                               If MyProject.Forms.frmAbfrageVerbesserung.Visible Then
+                                   MyProject.Forms.frmAbfrageVerbesserung.Aha.PerformClick()
+                               ElseIf MyProject.Forms.frmAbfrageErgebnis.Visible Then
+                                   Dim E = MyProject.Forms.frmAbfrageErgebnis
+                                   Gelesen = E.lblAbgefragt.Text & "/" & E.lblFalsch.Text & "/" & E.lblProzent.Text.Replace(" %", "")
+                                   E.Close()
+                               ElseIf Zug(Nummer) Then
+                                   Nummer += 1
+                               End If
+                           End Sub
+        T.Start()
+        Starten()
+        T.Stop()
+        Ergebnis = Gelesen
+    End Sub
+
     Sub Register()
-        ' With the result window on, the quiz leaves the saving to it: closing it writes the
-        ' protocol entry and the lesson.
-        Add("quiz: the result window saves protocol and lesson", Sub()
+        ' A text-entry quiz with the result window on: two right answers, one after a hint, one
+        ' empty answer (wrong, corrected in the correction window), then Beenden; closing the
+        ' result window saves the protocol entry and the lesson.
+        Add("quiz: text entry through to the saved result", Sub()
             LoginAs("Test_Quiz")
-            MakeLesson("Englisch", "Vier", "one=eins", "two=zwei", "three=drei", "four=vier")
-            AsIfAsked(4, 3)
-            MultipleChoiceAbfrage = True
-            Dim Ergebnis = MyProject.Forms.frmAbfrageErgebnis
-            Ergebnis.Show()
-            Check(Ergebnis.lblProzent.Text = "75 %" And Ergebnis.lblNote.Text = GetNote(Note), "shown")
-            Ergebnis.Close()
-            Check(Protokolleinträge() = 1 And ProtokollEintrag(1).Abfrageart = 1 And ProtokollEintrag(1).Richtig = 3, "protocol")
+            MakeLesson("Englisch", "Vier", "one=eins", "two=zwei", "three=drei", "four=vier", "five=fünf")
+            Dim Ergebnis As String = ""
+            Spiele(Sub() MyProject.Forms.frmVokabelTrainer.Btn_Textübung.PerformClick(),
+                   Function(Zug)
+                       Dim Q = MyProject.Forms.frmAbfrageTexteingabe
+                       If Not Q.Visible Then Return False
+                       Select Case Zug
+                           Case 0, 1 : Q.AntwortK.Text = Vokabeln(AktuelleVokabel).Fremdsprache
+                           Case 2 : Q.AntwortK.Text = Left(Vokabeln(AktuelleVokabel).Fremdsprache, 1) : Q.Tipp.PerformClick() : Q.AntwortK.Text = Vokabeln(AktuelleVokabel).Fremdsprache
+                           Case 3 : Q.AntwortK.Text = ""
+                           Case 4 : Q.BeginInvoke(New Action(AddressOf Q.AbfrageBeenden.PerformClick)) : Return True
+                           Case Else : Return False
+                       End Select
+                       Q.BeginInvoke(New Action(AddressOf Q.Prüfen.PerformClick))
+                       Return True
+                   End Function, Ergebnis)
+            Check(Ergebnis = "4/1/75", "result window " & Ergebnis)
+            Check(Protokolleinträge() = 1 And ProtokollEintrag(1).Abfrageart = 0 And ProtokollEintrag(1).Abgefragt = 4 And ProtokollEintrag(1).Richtig = 3, "protocol")
             LeseVokabeln()
-            Check(Vokabeln(1).Abfragen = 1, "lesson saved")
+            ' A word may come up twice, so the answers are counted over each word's history.
+            Dim Ergebnisse = Enumerable.Range(1, 5).SelectMany(Function(i) Vokabeln(i).FAnt).ToList()
+            Check(Ergebnisse.Where(Function(a) a = 10).Count() = 2 And Ergebnisse.Where(Function(a) a = 6).Count() = 1 And Enumerable.Range(1, 5).Sum(Function(i) Vokabeln(i).Abfragen) = 4, "lesson: " & String.Join(",", Ergebnisse))
+        End Sub)
+
+        ' The multiple-choice quiz: four right choices, graded by its own rule.
+        Add("quiz: multiple choice through to the saved result", Sub()
+            MakeLesson("Englisch", "Sechs", "red=rot", "blue=blau", "green=grün", "black=schwarz", "white=weiß", "grey=grau", "pink=rosa")
+            Dim Ergebnis As String = ""
+            Spiele(Sub() MyProject.Forms.frmVokabelTrainer.Btn_MCübung.PerformClick(),
+                   Function(Zug)
+                       Dim Q = MyProject.Forms.frmAbfrageMultipleChoice
+                       If Not Q.Visible Then Return False
+                       If Zug = 4 Then Q.BeginInvoke(New Action(AddressOf Q.AbfrageBeenden.PerformClick)) : Return True
+                       If Zug > 4 Then Return False
+                       Q.Antwortmöglichkeiten.SelectedItem = Vokabeln(AktuelleVokabel).Fremdsprache
+                       Q.BeginInvoke(New Action(AddressOf Q.Prüfen.PerformClick))
+                       Return True
+                   End Function, Ergebnis)
+            Check(Ergebnis = "4/0/100", "result window " & Ergebnis)
+            Check(Protokolleinträge() = 2 And ProtokollEintrag(2).Abfrageart = 1 And ProtokollEintrag(2).Note = Notengebung(100, 1), "protocol")
         End Sub)
 
         ' Fewer than 4 words: the lesson is saved, the protocol is not.
         Add("quiz: fewer than 4 words leave no protocol entry", Sub()
             Dim Vorher = Protokolleinträge()
             LeseVokabeln()
+            Dim Abfragen = Vokabeln(1).Abfragen
             AsIfAsked(3, 3)
             SpeichereAbfrage(0)
             Check(Protokolleinträge() = Vorher, "no entry")
             LeseVokabeln()
-            Check(Vokabeln(1).Abfragen = 2, "lesson saved")
+            Check(Vokabeln(1).Abfragen = Abfragen + 1, "lesson saved")
         End Sub)
 
         ' A full protocol takes no more entries; the user is told.
         Add("quiz: a full protocol takes no entry", Sub()
+            Dim Vorher = Protokolleinträge()
             LeseVokabeln()
             AsIfAsked(4, 4)
             AnzahlProtokolleinträge = 2000
             SpeichereAbfrage(0)
             Check(AnzahlProtokolleinträge = 2000, "still full")
-            Check(Protokolleinträge() = 1, "file unchanged")
+            Check(Protokolleinträge() = Vorher, "file unchanged")
         End Sub)
 
         ' A multi-unit quiz over two lessons, chosen in its dialog, saves into both files.
         Add("quiz: multi-unit selection saves both lessons", Sub()
-            LeseVokabeln()
+            MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
             Dim VierVorher = Vokabeln(1).Abfragen
             MakeLesson("Englisch", "Drei", "red=rot", "blue=blau", "green=grün")
             Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
@@ -74,8 +132,8 @@ Module QuizTests
             Auswahl.Hinzufuegen.PerformClick()
             CanceledRequest = True
             Auswahl.OK_Button.PerformClick()
-            Check(Not CanceledRequest And MultiUnitAbfrage And AktuelleAnzahlVokabeln = 7, "7 words of 2 lessons")
-            AsIfAsked(7, 7)
+            Check(Not CanceledRequest And MultiUnitAbfrage And AktuelleAnzahlVokabeln = 8, "8 words of 2 lessons")
+            AsIfAsked(8, 8)
             SpeichereAbfrage(0)
             Check(Not MultiUnitAbfrage, "multi-unit ended")
             MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Drei"
