@@ -27,6 +27,14 @@ Friend Class frmAbfrageMultiUnit
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         If LeseMultiUnitVokabeln() = 1 Then
+            ' With no words read the dialog stays open, and the main window gets its lesson back,
+            ' as after too many words.
+            If AktuelleAnzahlVokabeln = 0 Then
+                LeseVokabeln()
+                MultiUnitAbfrage = False
+                MsgBox("Bitte wählen Sie Lektionen aus, die Vokabeln enthalten!", MsgBoxStyle.Exclamation, "Multi Unit Abfrage")
+                Exit Sub
+            End If
             CanceledRequest = False
             Me.Close()
         End If

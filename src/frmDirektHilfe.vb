@@ -19,7 +19,7 @@ Partial Friend Class frmDirektHilfe
 	End Sub
 	
 	Private Sub frmInformation_LostFocus(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.LostFocus
-		Me.Close()
+		If Not Me.Disposing Then Me.Close()
 	End Sub
 	
   Private Sub InfoImage_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles InfoImage.Click

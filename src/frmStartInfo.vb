@@ -158,7 +158,10 @@ Friend Class frmStartInfo
                 Me.Close()
                 frmLogin.Dispose()
                 frmLogin.ShowDialog(frmVokabelTrainer)
-                If Trim(GeladenerBenutzer) = "" Then System.Windows.Forms.Application.Exit()
+                If Trim(GeladenerBenutzer) = "" Then
+                    System.Windows.Forms.Application.Exit()
+                    Exit Sub
+                End If
                 frmVokabelTrainer.AktualisiereSprachen(True, True)
             End If
         Else
