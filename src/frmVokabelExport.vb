@@ -167,7 +167,7 @@ Friend Class frmVokabelExport
             CodeResult = .ShowDialog
             ' On Cancel the current file name stays unchanged.
             If .FileName <> "" And CodeResult <> System.Windows.Forms.DialogResult.Cancel Then
-                FileName = .FileName
+                FileName = Replace(.FileName, "/", "\")
                 Dateiname.Text = FileName
             End If
         End With

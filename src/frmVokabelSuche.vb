@@ -79,7 +79,7 @@ Friend Class frmVokabelSuche
                 If Not (b = c) Then
                     For i = 0 To frmVokabelTrainer.LB_Lektionen.Items.Count - 1
                         c = UCase(frmVokabelTrainer.LB_Lektionen.Items(i))
-                        If c = b And FileExists(AktuelleSprache & b & ".lek") Then 'Kein Dir nötig da die Lektionsnamen auch Kompletten Pfad enthalten
+                        If c = b And FileExists(AktuelleSprache & frmVokabelTrainer.LB_Lektionen.Items(i) & ".lek") Then 'Kein Dir nötig da die Lektionsnamen auch Kompletten Pfad enthalten
                             frmVokabelTrainer.LB_Lektionen.SelectedIndex = i
                             Lek = True
                             Exit For

@@ -310,7 +310,7 @@ Partial Friend Class frmVokabelTrainer
                 Dim sFiles() As String = System.IO.Directory.GetFiles(quellpfad)
                 For Each sFile As String In sFiles
                     dateiquelle = sFile
-                    dateiziel = zielpfad & cut_file(sFile)
+                    dateiziel = zielpfad & cut_file(Replace(sFile, "/", "\"))
 
                     ' Files already present at the target are left unchanged, so the overwrite
                     ' flag on the copy never takes effect. The counter covers only newly copied

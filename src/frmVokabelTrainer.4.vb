@@ -288,14 +288,15 @@ errLabel:
                     .FileName = String.Concat(UserPath, "\", LB_Lektionen.Text, ".lek")
                 End If
                 Dim result As DialogResult = .ShowDialog()
+                .FileName = Replace(.FileName, "/", "\")
                 If .FileName = "" And result <> DialogResult.Cancel Then
                     Exit Do
                 ElseIf result = DialogResult.Cancel Then
                     Exit Sub
                 Else
-                    ' Paths are compared without regard to case, as Windows file names are. Only
-                    ' identical path strings are detected.
-                    If UCase(AktuelleLektion) = UCase(.FileName) Then
+                    ' Paths are compared without regard to case, as Windows file names are, and
+                    ' with backslashes only. Only identical path strings are detected.
+                    If UCase(Replace(AktuelleLektion, "/", "\")) = UCase(.FileName) Then
                         MsgBox("Der Dateiname ist der Ursprungsdateiname! Wählen Sie einen anderen Namen und/oder ein anderes Verzeichniss.", MsgBoxStyle.Critical, "Lektion kopieren...")
                     Else
                         Cursor.Current = Cursors.WaitCursor
