@@ -584,7 +584,6 @@ L0:
     Public Const WM_NCLBUTTONDOWN As Short = &HA1S
     Public Const HTCAPTION As Short = 2
 
-    Private Declare Function ShellExecute Lib "shell32" Alias "ShellExecuteA" (ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
 #End Region
 
     Private Declare Function SetCursorPos Lib "user32" (ByVal X As Integer, ByVal Y As Integer) As Integer

@@ -1,6 +1,6 @@
-' Stand-in for the Windows DLL calls (user32, kernel32, shfolder) that a job reaches unprotected and
-' that Mono does not have: managed code with the same names and arguments, so the callers in modMain
-' stay as they are.
+' Stand-in for the Windows DLL calls (user32, kernel32, shfolder, shell32) that a job reaches and
+' that Mono does not have: managed code with the same names and arguments, so the callers in
+' modMain stay as they are.
 Imports System.IO
 
 Partial Module modMain
@@ -61,6 +61,13 @@ Partial Module modMain
         If (Folder And &H8000) <> 0 Then Directory.CreateDirectory(Pfad)
         strPath = Pfad & vbNullChar
         Return 0
+    End Function
+
+    ' ShellExecute (shell32): hands lpFile, a web address or a mailto: address, to the desktop's
+    ' opener xdg-open, which Mono's own shell start does not reach; above 32 means it started.
+    Private Function ShellExecute(ByVal hWnd As Integer, ByVal lpOperation As String, ByVal lpFile As String, ByVal lpParameters As String, ByVal lpDirectory As String, ByVal nShowCmd As Integer) As Integer
+        Process.Start("xdg-open", """" & lpFile & """")
+        Return 33
     End Function
 
 End Module
