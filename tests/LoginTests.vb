@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports ObneZo
 Imports ObneZo.My
 
@@ -40,6 +41,35 @@ Module LoginTests
                 Check(Login.PassierePasswort() = (Versuch = "geheim"), Versuch)
             Next
             LehrerPasswort = ""
+        End Sub)
+
+        ' A language copied from the list's context menu to a user ticked in the dialog.
+        Add("users: copy a language to another local user", Sub()
+            LoginAs("Test_Ziel")
+            LoginAs("Test_Quelle")
+            MakeLesson("Englisch", "Tiere", "dog=Hund")
+            WhenDialogOpens(Sub()
+                                Dim Auswahl = MyProject.Forms.frmBenutzerAuswahl2
+                                Auswahl.CheckedListBox1.SetItemChecked(Auswahl.CheckedListBox1.Items.IndexOf("Test_Ziel"), True)
+                                Auswahl.OK_Button.PerformClick()
+                            End Sub)
+            MyProject.Forms.frmVokabelTrainer.ZuAnderemLokalenBenutzerToolStripMenuItem_Click(Nothing, EventArgs.Empty)
+            Check(File.Exists(PfadBenutzerProgramData & "Test_Ziel.ovb\Englisch.spr\Tiere.lek"), "copied")
+        End Sub)
+
+        ' Cancelling the login at the start, with no user yet, ends the program quietly: the
+        ' splash's last tick stops after Application.Exit and makes no main window again.
+        Add("login: cancelling the first login ends the program", Sub()
+            GeladenerBenutzer = ""
+            Dim Splash = MyProject.Forms.frmStartInfo
+            Splash.Show()
+            For Each Feld In {"AnimationIndex", "SIndex"}
+                GetType(frmStartInfo).GetField(Feld, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Splash, 7)
+            Next
+            WhenDialogOpens(Sub() MyProject.Forms.frmLogin.Cancel_Button.PerformClick())
+            GetType(frmStartInfo).GetMethod("Start_Timer_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Splash, {Splash, EventArgs.Empty})
+            Dim Haupt = CType(MyProject.Forms.GetType().GetField("m_frmVokabelTrainer").GetValue(MyProject.Forms), Form)
+            Check(GeladenerBenutzer = "" And Application.OpenForms.Count = 0 And Haupt.IsDisposed, "main window made again")
         End Sub)
     End Sub
 

@@ -63,6 +63,16 @@ Module PrintTests
             Suche.Suchen.PerformClick()
             Dim Text = Gedruckt(Sub() Suche.Drucken.PerformClick())
             Check(Text.Contains("Katze") And Text.Contains("Wels") And Not Text.Contains("Kuh") And Text.Contains("Zallarel"), Text)
+        End Sub)
+
+        ' A hit in another lesson, chosen with Yes, becomes the main window's lesson.
+        Add("search: jump to a hit's lesson", Sub()
+            Dim Suche = MyProject.Forms.frmVokabelSuche
+            For Each Zeile As DataGridViewRow In Suche.Suchergebnis.Rows
+                Zeile.Selected = CStr(Zeile.Cells(4).Value) = "Tiere"
+            Next
+            Suche.LektionAuswählen()
+            Check(MyProject.Forms.frmVokabelTrainer.LB_Lektionen.Text = "Tiere", MyProject.Forms.frmVokabelTrainer.LB_Lektionen.Text)
             Suche.Close()
         End Sub)
 

@@ -141,6 +141,24 @@ Module QuizTests
             MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
             Check(Vokabeln(1).Abfragen = VierVorher + 1, "Vier saved")
         End Sub)
+
+        ' OK with only a lesson without words starts no quiz: the dialog stays open, and the main
+        ' window has its lesson back.
+        Add("quiz: multi-unit selection without words starts nothing", Sub()
+            MakeLesson("Englisch", "Leer")
+            MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
+            Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
+            Auswahl.Dispose()
+            Auswahl = MyProject.Forms.frmAbfrageMultiUnit
+            Auswahl.Show()
+            Auswahl.Lektionen.SelectedItems.Add("Leer")
+            Auswahl.Hinzufuegen.PerformClick()
+            CanceledRequest = True
+            Auswahl.OK_Button.PerformClick()
+            Check(CanceledRequest And Auswahl.Visible, "no quiz")
+            Check(Not MultiUnitAbfrage And AktuelleAnzahlVokabeln = 5, "lesson Vier back")
+            Auswahl.Close()
+        End Sub)
     End Sub
 
 End Module

@@ -74,12 +74,13 @@ Module Runner
                                    End Sub
         Antworter.Start()
         StartTests.Register()
-        LoginTests.Register()
         WordListTests.Register()
         ImportTests.Register()
         QuizTests.Register()
         ExcelTests.Register()
         PrintTests.Register()
+        ' Last, as its last test ends the program with Application.Exit.
+        LoginTests.Register()
         Dim Passed, Failed As Integer
         For Each T In Tests
             Try
