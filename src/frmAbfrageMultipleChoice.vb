@@ -587,15 +587,7 @@ Friend Class frmAbfrageMultipleChoice
                 If AnzahlAbgefragte > 0 Then 'nur wenn mindestens eine Abfrage gemacht wurde
                     MultipleChoiceAbfrage = True
                 Else
-                    If Not MultiUnitAbfrage Then
-                        SchreibeVokabeln()
-                    Else
-                        If AnzahlAbgefragteKomplett > 0 Then 'z.B. Zeitbegrenzung
-                            SchreibeMultiUnitVokabeln()
-                        End If
-                        LeseVokabeln()
-                        MultiUnitAbfrage = False
-                    End If
+                    SpeichereAbfrage(eAbfrageArt.MultipleChoiceAbfrage)
                 End If
             Else
                 SpeichereAbfrage(eAbfrageArt.MultipleChoiceAbfrage)

@@ -1432,15 +1432,7 @@ Friend Class frmAbfrageTexteingabe
 				If AnzahlAbgefragte > 0 Then
 					MultipleChoiceAbfrage = False
 				Else
-					If Not MultiUnitAbfrage Then
-						SchreibeVokabeln()
-					Else
-						If AnzahlAbgefragteKomplett > 0 Then
-							SchreibeMultiUnitVokabeln()
-						End If
-						LeseVokabeln()
-						MultiUnitAbfrage = False
-					End If
+					SpeichereAbfrage(0)
 				End If
 			Else
 				SpeichereAbfrage(0)
