@@ -113,6 +113,7 @@ ErrorHandler:
         ' shows the error view. All other reports, including (0, 0), (90, 0) and (100, 0), change
         ' nothing.
         If e.ProgressPercentage = 10 And e.UserState = 0 Then
+            Me.Cursor = Cursors.WaitCursor
             RefreshDisplay(True)
         ElseIf e.ProgressPercentage = 0 And Not e.UserState = 0 Then
             RefreshDisplay(False)
@@ -124,6 +125,7 @@ ErrorHandler:
 
         ' A successful run that returns an empty string also gets here, and RefreshDisplay then
         ' shows "Listenabgleich nicht möglich".
+        Me.Cursor = Cursors.Default
         If Not e.Cancelled Then
             RefreshDisplay(False, CType(e.Result, String))
         End If
@@ -187,6 +189,8 @@ ErrorHandler:
                             Me.DownloadTree.Nodes.Item(VokabelTauschbörse(i).HeimatSprache).Nodes.Item(VokabelTauschbörse(i).FremdSprache).StateImageIndex = 0
                         End If
                         'Zweiter Durchgang, ordne gemeinsame Knoten
+                        ' An earlier node with the same title gives up its key, so the lookups below reach the new one.
+                        If Me.DownloadTree.Nodes.Item(VokabelTauschbörse(i).HeimatSprache).Nodes.Item(VokabelTauschbörse(i).FremdSprache).Nodes.ContainsKey(VokabelTauschbörse(i).Titel) Then Me.DownloadTree.Nodes.Item(VokabelTauschbörse(i).HeimatSprache).Nodes.Item(VokabelTauschbörse(i).FremdSprache).Nodes.Item(VokabelTauschbörse(i).Titel).Name = String.Empty
                         Me.DownloadTree.Nodes.Item(VokabelTauschbörse(i).HeimatSprache).Nodes.Item(VokabelTauschbörse(i).FremdSprache).Nodes.Add(VokabelTauschbörse(i).Titel, VokabelTauschbörse(i).Titel)
                         ' Tag = i on the title and on each detail row below is what lets
                         ' AfterSelect and cmdDownload tell entry rows from header rows.
