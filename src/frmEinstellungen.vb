@@ -286,7 +286,7 @@ Friend Class frmEinstellungen
         Dim NeuerBenutzerpfad As String
         With frmVokabelTrainer.DialogFolder
             .Description = "Wählen Sie einen Pfad"
-            .RootFolder = UserPath
+            .SelectedPath = UserPath
 
             ErgebnisDialog = .ShowDialog
 
