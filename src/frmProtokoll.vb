@@ -361,7 +361,7 @@ FehlerHandler:
 		Dim ZeileAnzeigen As Boolean
 		Dim EintrageDesUsers As Integer
 		Dim BedeutungString As String
-		Dim Nr As Integer
+		Static Nr As Integer
 
 		On Error GoTo DruckFehlerHandler
 		' With no printer available the page is left blank and no message is shown.
@@ -370,7 +370,7 @@ FehlerHandler:
 		Cursor.Current = Cursors.WaitCursor
 
 		'Anzahl der Einträge des aktuellen Nutzers ermitteln
-		Nr = 0
+		If i = 1 Then Nr = 0
 		EintrageDesUsers = 0
 		If ShowAllUsers.Checked = False Then
 			' Uses the same case-insensitive user match as the grid, so the printed count agrees
@@ -493,7 +493,6 @@ FehlerHandler:
 
 					'Eintrag drucken
 					If ZeileAnzeigen Then
-						Nr = Nr + 1
 
 						'Falls weniger als 3 Zeilen auf der Seite sind (Z = AktZeile * ZeilenHöhe+yPos) neue Seite beginnen
 						If LbU < yPos + TextSIze.Height * 3 Then
@@ -511,6 +510,7 @@ FehlerHandler:
 							Return
 						End If
 
+						Nr = Nr + 1
 						DruckeText(e, CStr(Nr), FontNormal, Brushes.Black, xPos, yPos, TextSIze, 45)
 						xPos = xPos + 45
 						DruckeText(e, ProtokollEintrag(j).Sprache, FontNormal, Brushes.Black, xPos, yPos, TextSIze, 120)
@@ -560,10 +560,10 @@ FehlerHandler:
 						End If
 						xPos = xPos + 70
 						DruckeText(e, s, FontNormal, Brushes.Black, xPos, yPos, TextSIze, -1)
-					End If
 
-					xPos = LbB
-					yPos = yPos + TextSIze.Height
+						xPos = LbB
+						yPos = yPos + TextSIze.Height
+					End If
 
 				Next j
 			Else
