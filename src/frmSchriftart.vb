@@ -2,6 +2,7 @@ Friend Class frmSchriftart
 	Inherits System.Windows.Forms.Form
 
 	Dim IsInitializing As Boolean
+	Dim VorschauFont As Font
 
 	Const VorschauBeispielTextDefault As String = "Geben Sie einen Text ein."
 
@@ -84,6 +85,8 @@ Friend Class frmSchriftart
 			FontName = FontsList.Text
             Dim F As New Font(FontName, 14, FontStyle.Regular)
             TextFeld.Font = F
+            If VorschauFont IsNot Nothing Then VorschauFont.Dispose()
+            VorschauFont = F
 		End If
 	End Sub
 
