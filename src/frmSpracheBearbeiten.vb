@@ -88,6 +88,9 @@ Friend Class frmSpracheBearbeiten
                                 Rename(UserPath & "\" & frmVokabelTrainer.LB_Sprachen.Text & ".spr", UserPath & "\" & Neuer_Sprachen_Name.Text & ".spr")
                                 My.Settings.ZuletztBearbeiteteSprache = Neuer_Sprachen_Name.Text
                                 frmVokabelTrainer.AktualisiereSprachen(True, False)
+                            Else
+                                MsgBox("Es ist bereits eine Sprache oder ein Ordner mit diesem Namen vorhanden! Verwenden Sie einen anderen Namen.", MsgBoxStyle.Exclamation, "Sprache umbenennen")
+                                Exit Sub
                             End If
                         End If
                     End If
