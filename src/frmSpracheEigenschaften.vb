@@ -352,7 +352,7 @@ Exit_Sub:
         ' Schutz der Datei setzen
         If chkSchreibschutz.Checked = True Then Schreibschutz = 1 Else Schreibschutz = 0
         ' 1 sets write protection and 0 clears it.
-        AttributSetzen(UserPath & "\" & frmVokabelTrainer.LB_Sprachen.Text & ".spr\", Schreibschutz)
+        AttributSetzen(UserPath & "\" & frmVokabelTrainer.LB_Sprachen.Text & ".spr", Schreibschutz)
 
         ' HL: Formatieren
         If Trim(txtHLName.Text) <> "" Then SpracheHomeLanguage = Replace(Trim(txtHLName.Text), """", "'")
