@@ -177,7 +177,7 @@ L0:
 		
 		With frmVokabelTrainer.DialogFolder
 			.Description = "Wählen Sie den Sicherungsort"
-			.RootFolder = CInt(UserPath)
+			.SelectedPath = UserPath
 			antwort = .ShowDialog
 			' A cancelled dialog, an empty selection or a missing folder leaves the current text
 			' unchanged.
