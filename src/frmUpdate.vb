@@ -156,13 +156,10 @@ Partial Friend Class frmUpdate
         ' UI changes go through ReportProgress, which raises ProgressChanged on the UI thread.
         ' Reports at 10 and 0 drive the display; 90 and 100 are ignored there.
         bkgWorker.ReportProgress(0, 0)
-        Cursor.Current = Cursors.WaitCursor ' Mauszeiger --> Wartezeichen
-        Application.DoEvents() ' Sicherstellen, dass sich der Mauszeiger aktualisiert
         bkgWorker.ReportProgress(10, 0)
         WaitSomeTime(50) ' Das Warten dient vor allem der Simulation eines Ladevorganges
 
         bkgWorker.ReportProgress(90, 0)
-        Cursor.Current = Cursors.Default ' Mauszeiger zurücksetzen
         bkgWorker.ReportProgress(100, 0)
         Exit Sub
         '---
@@ -180,6 +177,7 @@ L0:
     Private Sub bkgWorker_ProgressChanged(sender As Object, e As System.ComponentModel.ProgressChangedEventArgs) Handles bkgWorker.ProgressChanged
         If e.ProgressPercentage = 10 And e.UserState = 0 Then
             ' Anzeige vor dem Laden
+            Me.UseWaitCursor = True ' Mauszeiger --> Wartezeichen
             Call RefreshDisplay(True)
         ElseIf e.ProgressPercentage = 0 And e.UserState <> 0 Then
             ' Anzeige falls ein Fehler aufgetreten ist
@@ -188,9 +186,10 @@ L0:
     End Sub
 
     Private Sub bkgWorker_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bkgWorker.RunWorkerCompleted
+        Me.UseWaitCursor = False ' Mauszeiger zurücksetzen
         If Not e.Cancelled Then
             ' Anzeige nach dem Laden
-            Call RefreshDisplay(False, e.Result.ToString)
+            Call RefreshDisplay(False, Convert.ToString(e.Result))
         End If
     End Sub
 
