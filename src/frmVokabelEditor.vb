@@ -847,6 +847,8 @@ VokabelnSpeichern:
             Me.SetVerändert(False)
             If Eingabe_AFeld.Enabled And Eingabe_AFeld.Visible Then Eingabe_AFeld.Focus()
             If Ändern Then frmVokabelDisplay.AktualisiereDisplay()
+        Else
+            GoTo UnloadCanceled
         End If
 
         Me.SetVerändert(False)

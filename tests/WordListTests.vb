@@ -19,6 +19,24 @@ Module WordListTests
             Liste.Close()
             Check(WordsIn("Fünf") = "one,three,five", WordsIn("Fünf"))
         End Sub)
+
+        ' A new word in a lesson that became read-only: Yes to saving keeps the editor open, and
+        ' once the lesson is writable again the next close saves the word.
+        Add("editor: a failed save keeps the editor open", Sub()
+            MakeLesson("Englisch", "Schutz", "one=eins")
+            Dim Editor = MyProject.Forms.frmVokabelEditor
+            Editor.Show()
+            SetAttr(AktuelleLektion, FileAttribute.ReadOnly)
+            Editor.Eingabe_Neue.PerformClick()
+            Editor.Eingabe_AFeld.Text = "two"
+            Editor.Eingabe_BFeld.Text = "zwei"
+            Editor.Aendern.PerformClick()
+            Editor.Beenden.PerformClick()
+            Check(Editor.Visible, "editor closed")
+            SetAttr(AktuelleLektion, FileAttribute.Normal)
+            Editor.Beenden.PerformClick()
+            Check(Not Editor.Visible And WordsIn("Schutz") = "one,two", WordsIn("Schutz"))
+        End Sub)
     End Sub
 
 End Module
