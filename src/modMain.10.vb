@@ -292,12 +292,16 @@ Partial Module modMain
         Length = Len(Filename)
         For i = Len(Filename) To 1 Step -1
             Temp = Mid(Filename, i, 1)
-            If Temp <> "." Then
+            If Temp = "\" Then
+                Text = ""
+                Exit For
+            ElseIf Temp <> "." Then
                 Text = Temp & Text
             Else
                 Exit For
             End If
         Next i
+        If i < 1 Then Text = ""
         GetFileExtension = UCase(Text)
     End Function
 
