@@ -85,6 +85,8 @@ Partial Module modMain
                 Return False
             Catch ex As Exception
                 Return False
+            Finally
+                If cBuffer IsNot Nothing Then cBuffer.Close()
             End Try
             Return True
         End If
