@@ -57,10 +57,10 @@ Partial Module modMain
                 Case DateTimeTypeEnum.DateAndTime
                     Return Date.FromOADate([DateSerial](xYear, xMonth, xDay).ToOADate + [TimeSerial](xHour, xMinute, xSecond).ToOADate)
 
-                Case CInt([Today].ToOADate)
+                Case DateTimeTypeEnum.OnlyDate
                     Return [DateSerial](xYear, xMonth, xDay)
 
-                Case CInt([TimeOfDay].ToOADate)
+                Case DateTimeTypeEnum.OnlyTime
                     Return [TimeSerial](xHour, xMinute, xSecond)
 
                 Case Else
@@ -99,7 +99,7 @@ Fehler1:
         Dim xK As Integer
         Dim xZ As Integer
         Dim xS As Integer
-        Dim xL As Integer
+        Dim xL As Long
         Dim xIx As Short
         Dim xK1, xK2, xK3 As String
         xK1 = ""
@@ -107,7 +107,7 @@ Fehler1:
         xK3 = ""
 
         If FileExists(Filename) And Filename <> "" Then
-            xL = CInt(FileLen(Filename))
+            xL = FileLen(Filename)
             'Größe in Bytes ermitteln
             If Not InBytes Then
                 If xL >= 1073741824 Then
@@ -235,7 +235,7 @@ fehler1:
         Dim xtrans As Double = My.Settings.AppFensterDurchsichtigkeit
 
         If xtrans > 0 And xtrans <= 1 Then
-            Fenster.Opacity = 1
+            Fenster.Opacity = xtrans
         End If
         Exit Sub
 Fehler1:
