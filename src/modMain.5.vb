@@ -38,6 +38,7 @@ Partial Module modMain
 		Dim InfoZeileA As String
 		Dim InfoCol() As String
 		Dim VersionErrMsg As Boolean
+		Dim AnzahlVorZeile As Short
 		Dim i As Short
 		Dim j As Short
 		Dim RetVal As Short
@@ -71,6 +72,7 @@ Partial Module modMain
 			FileVersionA = ""
 			' Both values are reset per file so header detection starts over for each lesson.
 			InfoZeileA = "" '4/27/04
+			AnzahlVorZeile = AktuelleAnzahlVokabeln
 			
 			'Kontrolle, ob Datei überhaupt vorhanden (Array in Mehrplatzversion?)
 			If FileExists(LektionFileA) Then
@@ -83,6 +85,7 @@ Partial Module modMain
 						' empty file. InfoCol then stays Nothing, indexing it throws, and the
 						' catch ends this file with no entries loaded.
 						While Not MyReader.EndOfData Or FileVersionA = ""
+							AnzahlVorZeile = AktuelleAnzahlVokabeln
 							InfoCol = Nothing
 							If Not MyReader.EndOfData Then
 								InfoCol = MyReader.ReadFields()
@@ -117,7 +120,12 @@ Partial Module modMain
 									MLektion(AnzahlMLektionen).HeaderVersion = FileVersionA
 									
 									If InfoCol(0) <> "" Then
-										AktuelleAnzahlVokabeln = 1
+										If AktuelleAnzahlVokabeln < 10000 Then
+											AktuelleAnzahlVokabeln = AktuelleAnzahlVokabeln + 1
+										Else
+											MyReader.Close()
+											GoTo MaxLektionsMessage
+										End If
 									Else
 										' An empty first field is skipped, and the next line is
 										' tested as a header again because FileVersionA is no
@@ -180,6 +188,7 @@ Partial Module modMain
 								Case Else
 									' An unsupported version only sets a flag. The remaining
 									' lessons are still read, and one message is shown at the end.
+									AktuelleAnzahlVokabeln = AnzahlVorZeile
 									GoTo VersionError
 							End Select
 						End While
@@ -219,6 +228,7 @@ EndOfTextFile:
 						If Not MyReader Is Nothing Then
 							MyReader.Close()
 						End If
+						AktuelleAnzahlVokabeln = AnzahlVorZeile
 					End Try
 				End Using
 			End If

@@ -159,6 +159,25 @@ Module QuizTests
             Check(Not MultiUnitAbfrage And AktuelleAnzahlVokabeln = 5, "lesson Vier back")
             Auswahl.Close()
         End Sub)
+
+        ' A lesson in the old format without a header line, chosen after another, adds its words
+        ' behind those of the first.
+        Add("quiz: multi-unit selection with an old-format lesson", Sub()
+            MakeLesson("Englisch", "Alt")
+            Dim Zeile = Function(Fremd As String, Heimisch As String) String.Join(" ", {"0", Fremd, Heimisch, ""}.Concat(Enumerable.Repeat("0", 20)).Select(Function(Feld) """" & Feld & """"))
+            File.WriteAllLines(AktuelleLektion, {Zeile("sun", "Sonne"), Zeile("moon", "Mond")})
+            MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
+            Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
+            Auswahl.Dispose()
+            Auswahl = MyProject.Forms.frmAbfrageMultiUnit
+            Auswahl.Show()
+            Auswahl.Lektionen.SelectedItems.Add("Vier")
+            Auswahl.Lektionen.SelectedItems.Add("Alt")
+            Auswahl.Hinzufuegen.PerformClick()
+            Auswahl.OK_Button.PerformClick()
+            Check(MultiUnitAbfrage And AktuelleAnzahlVokabeln = 7 And Vokabeln(6).Fremdsprache = "sun", AktuelleAnzahlVokabeln & " words")
+            LeseVokabeln()
+        End Sub)
     End Sub
 
 End Module
