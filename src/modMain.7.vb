@@ -60,6 +60,7 @@ Partial Module modMain
                 frmVokabelTrainer.slIcon.Image = Nothing
                 ' Cursor zurück ändern
                 MsgBox("Die Lektion '" & AktuelleLektion & "' ist schreibgeschützt und konnte deshalb nicht gespeichert werden.", MsgBoxStyle.Exclamation, "Lektion sichern")
+                RueckGabeWert = 0
             Else
                 Try
                     ' Datei öffnen und speichern
