@@ -403,6 +403,7 @@ Partial Module modMain
                 WriteLogException(ex, True)
                 ' Every error other than a configuration error is logged and then passed on to the
                 ' caller.
+                SaveSettingsIsWorking = False
                 Throw ex
             End Try
         End If
