@@ -458,7 +458,7 @@ Friend Class frmAbfrageMultipleChoice
                 ' ProzentBereitsAbgefragt stays 0 unless this answer was a word's first time. For
                 ' example, 3 of 8 words gives 37.5, which rounds to 38. So the two checks below
                 ' react only to an answer that newly reaches the limit.
-                ProzentBereitsAbgefragt = CInt(CInt(AnzahlBereitsAbgefragt / AktuelleAnzahlVokabeln * 100))
+                ProzentBereitsAbgefragt = CInt(AnzahlBereitsAbgefragt / AktuelleAnzahlVokabeln * 100)
                 lblAbgefragt.Text = CStr(ProzentBereitsAbgefragt) & " Prozent abgefragt"
                 If Not MultiUnitAbfrage Then
                     lblProzentAbgefragt.Text = CStr(ProzentBereitsAbgefragt) & " %"

@@ -61,8 +61,7 @@ Partial Module modMain
 		
 		' With no selected lessons the bound is -1, the loop does not run, and the return is 1
 		' with no entries.
-		Dim tmpUBound As Short = frmAbfrageMultiUnit.AusgewählteLektionen.Items.Count - 1
-		For i = 0 To tmpUBound
+		For i = 0 To frmAbfrageMultiUnit.AusgewählteLektionen.Items.Count - 1
 			' The lesson is counted before its file is checked, so a missing file still takes a
 			' slot in MLektion. MLektion is filled from index 1.
 			AnzahlMLektionen = AnzahlMLektionen + 1

@@ -421,7 +421,7 @@ ErrorHandler:
                 frmVokabelTrainer.lblLektion.Text = "Es ist keine Lektion vorhanden (1)."
             End If
         Else
-            frmVokabelTrainer.lblSprache.Text = CStr("- keine -")
+            frmVokabelTrainer.lblSprache.Text = "- keine -"
             frmVokabelTrainer.lblSprache.Visible = False
             frmVokabelTrainer.lblLektion.Text = "Es ist keine Sprache vorhanden."
         End If
