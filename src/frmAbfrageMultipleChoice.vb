@@ -11,9 +11,9 @@ Friend Class frmAbfrageMultipleChoice
 	''' Indices run from 1 to AktuelleAnzahlVokabeln, so at most 10000 words fit and element 0 is
 	''' unused.
 	''' </summary>
-	Private VokabelBereitsAbgefragt(10000) As Boolean
+	Private VokabelBereitsAbgefragt(MaxVokabeln) As Boolean
 	Private AnzahlBereitsAbgefragt As Integer
-	Private NochNichtAbgefragteVokabeln(10000) As Integer
+	Private NochNichtAbgefragteVokabeln(MaxVokabeln) As Integer
 	Private AnzahlNochNichtAbgefragteVokabeln As Integer
 
 	Private Sub AbfrageBeenden_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles AbfrageBeenden.Click

@@ -10,14 +10,14 @@ Friend Class frmAbfrageTexteingabe
 	Private Mit_tip As Boolean
 	
 	'Die Liste auf 10000 Vokabeln beschränken.
-	Dim VokabelBereitsAbgefragt(10000) As Boolean
+	Dim VokabelBereitsAbgefragt(MaxVokabeln) As Boolean
 	''' <summary>
 	''' Distinct words asked at least once. Only indices 1 to AktuelleAnzahlVokabeln of
 	''' VokabelBereitsAbgefragt are used, and index 0 stays unused.
 	''' </summary>
 	Dim AnzahlBereitsAbgefragt As Integer
 	'Die Liste auf 10000 Vokabeln beschränken.
-	Dim NochNichtAbgefragteVokabeln(10000) As Integer
+	Dim NochNichtAbgefragteVokabeln(MaxVokabeln) As Integer
 	''' <summary>
 	''' Number of entries in NochNichtAbgefragteVokabeln (1-based word indices). It is rebuilt
 	''' before every question.

@@ -85,7 +85,7 @@ Partial Module modMain
                             End If
                         Else
                             'Die Version wurde bereits einmal festgelegt, lies jetzt die Einträge
-                            If AnzahlProtokolleinträge < 2000 Then
+                            If AnzahlProtokolleinträge < MaxAnzahlProtokolleinträge Then
                                 AnzahlProtokolleinträge += 1
                                 ' The real count replaces the count taken from the header, so a
                                 ' wrong header value has no effect once entries are read.

@@ -119,7 +119,7 @@ Partial Module modMain
 									MLektion(AnzahlMLektionen).HeaderVersion = FileVersionA
 									
 									If InfoCol(0) <> "" Then
-										If AktuelleAnzahlVokabeln < 10000 Then
+										If AktuelleAnzahlVokabeln < MaxVokabeln Then
 											AktuelleAnzahlVokabeln = AktuelleAnzahlVokabeln + 1
 										Else
 											MyReader.Close()
@@ -137,7 +137,7 @@ Partial Module modMain
 								' selected lessons share Vokabeln from index 1 upward and the
 								' 10000 limit applies to their total. Vokabeln must therefore hold
 								' index 10000.
-								If AktuelleAnzahlVokabeln < 10000 Then
+								If AktuelleAnzahlVokabeln < MaxVokabeln Then
 									AktuelleAnzahlVokabeln = AktuelleAnzahlVokabeln + 1
 								Else
 									MyReader.Close()
