@@ -69,6 +69,9 @@ Friend Class frmLektionBearbeiten
                                 Rename(AktuelleLektion, UserPath & "\" & frmVokabelTrainer.LB_Sprachen.Text & ".spr\" & Neuer_Lektions_Name.Text & ".lek")
                                 My.Settings.ZuletztBearbeiteteLektion = Neuer_Lektions_Name.Text
                                 frmVokabelTrainer.AktualisiereLektionen(True)
+                            Else
+                                MsgBox("Es ist bereits eine Lektion oder eine andere Datei mit diesem Namen vorhanden! Verwenden Sie einen anderen Namen.", MsgBoxStyle.Exclamation, "Lektion umbenennen")
+                                Exit Sub
                             End If
                         End If
                     End If
