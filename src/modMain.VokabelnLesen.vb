@@ -118,34 +118,26 @@ Partial Module modMain
 									
 									MLektion(AnzahlMLektionen).HeaderVersion = FileVersionA
 									
-									If InfoCol(0) <> "" Then
-										If AktuelleAnzahlVokabeln < MaxVokabeln Then
-											AktuelleAnzahlVokabeln = AktuelleAnzahlVokabeln + 1
-										Else
-											MyReader.Close()
-											GoTo MaxLektionsMessage
-										End If
-									Else
+									If InfoCol(0) = "" Then
 										' An empty first field is skipped, and the next line is
 										' tested as a header again because FileVersionA is no
 										' longer empty.
 										Continue While
 									End If
 								End If
+							End If
+							' The count is not reset between lessons, so entries of all
+							' selected lessons share Vokabeln from index 1 upward and the
+							' 10000 limit applies to their total. Vokabeln must therefore hold
+							' index 10000.
+							If AktuelleAnzahlVokabeln < MaxVokabeln Then
+								AktuelleAnzahlVokabeln = AktuelleAnzahlVokabeln + 1
 							Else
-								' The count is not reset between lessons, so entries of all
-								' selected lessons share Vokabeln from index 1 upward and the
-								' 10000 limit applies to their total. Vokabeln must therefore hold
-								' index 10000.
-								If AktuelleAnzahlVokabeln < MaxVokabeln Then
-									AktuelleAnzahlVokabeln = AktuelleAnzahlVokabeln + 1
-								Else
-									MyReader.Close()
-									' Exceeding the total abandons the combined quiz. The code
-									' below reloads the single lesson named by AktuelleLektion and
-									' returns 0.
-									GoTo MaxLektionsMessage
-								End If
+								MyReader.Close()
+								' Exceeding the total abandons the combined quiz. The code
+								' below reloads the single lesson named by AktuelleLektion and
+								' returns 0.
+								GoTo MaxLektionsMessage
 							End If
 							
 							Select Case FileVersionA
