@@ -81,8 +81,6 @@ Friend Class frmVokabelTauschbörse
         On Error GoTo ErrorHandler
 
         Me.bkgWorker.ReportProgress(0, 0)
-        Windows.Forms.Cursor.Current = Cursors.WaitCursor
-        Windows.Forms.Application.DoEvents()
 
         Me.bkgWorker.ReportProgress(10, 0)
         WaitSomeTime(50)
@@ -91,7 +89,6 @@ Friend Class frmVokabelTauschbörse
         e.Result = OpenURL(iLink(iLinkAction.VokabelTauschbörse))
 
         Me.bkgWorker.ReportProgress(90, 0)
-        Windows.Forms.Cursor.Current = Cursors.Default
 
         'Abschluss!
         Me.bkgWorker.ReportProgress(100, 0)
@@ -113,7 +110,7 @@ ErrorHandler:
         ' shows the error view. All other reports, including (0, 0), (90, 0) and (100, 0), change
         ' nothing.
         If e.ProgressPercentage = 10 And e.UserState = 0 Then
-            Me.Cursor = Cursors.WaitCursor
+            Me.UseWaitCursor = True
             RefreshDisplay(True)
         ElseIf e.ProgressPercentage = 0 And Not e.UserState = 0 Then
             RefreshDisplay(False)
@@ -125,7 +122,7 @@ ErrorHandler:
 
         ' A successful run that returns an empty string also gets here, and RefreshDisplay then
         ' shows "Listenabgleich nicht möglich".
-        Me.Cursor = Cursors.Default
+        Me.UseWaitCursor = False
         If Not e.Cancelled Then
             RefreshDisplay(False, CType(e.Result, String))
         End If
