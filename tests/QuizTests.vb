@@ -22,6 +22,22 @@ Module QuizTests
         Return AnzahlProtokolleinträge
     End Function
 
+    ' Chooses Lektionen in a fresh multi-unit dialog and presses OK; returns the dialog.
+    ' CanceledRequest is set first, so an accepted choice shows as CanceledRequest = False.
+    Function MultiUnitWählen(ByVal ParamArray Lektionen As String()) As frmAbfrageMultiUnit
+        Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
+        Auswahl.Dispose()
+        Auswahl = MyProject.Forms.frmAbfrageMultiUnit
+        Auswahl.Show()
+        For Each Lektion In Lektionen
+            Auswahl.Lektionen.SelectedItems.Add(Lektion)
+        Next
+        Auswahl.Hinzufuegen.PerformClick()
+        CanceledRequest = True
+        Auswahl.OK_Button.PerformClick()
+        Return Auswahl
+    End Function
+
     ' Runs Starten and plays the quiz with Zug (called with 0, 1, 2, ... while it returns True;
     ' it posts its clicks, so each modal window opens outside the timer), acknowledging the
     ' correction window; Ergebnis gets "asked/wrong/percent" from the result
@@ -123,15 +139,7 @@ Module QuizTests
             MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
             Dim VierVorher = Vokabeln(1).Abfragen
             MakeLesson("Englisch", "Drei", "red=rot", "blue=blau", "green=grün")
-            Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
-            Auswahl.Dispose()
-            Auswahl = MyProject.Forms.frmAbfrageMultiUnit
-            Auswahl.Show()
-            Auswahl.Lektionen.SelectedItems.Add("Vier")
-            Auswahl.Lektionen.SelectedItems.Add("Drei")
-            Auswahl.Hinzufuegen.PerformClick()
-            CanceledRequest = True
-            Auswahl.OK_Button.PerformClick()
+            MultiUnitWählen("Vier", "Drei")
             Check(Not CanceledRequest And MultiUnitAbfrage And AktuelleAnzahlVokabeln = 8, "8 words of 2 lessons")
             AsIfAsked(8, 8)
             SpeichereAbfrage(0)
@@ -147,14 +155,7 @@ Module QuizTests
         Add("quiz: multi-unit selection without words starts nothing", Sub()
             MakeLesson("Englisch", "Leer")
             MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
-            Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
-            Auswahl.Dispose()
-            Auswahl = MyProject.Forms.frmAbfrageMultiUnit
-            Auswahl.Show()
-            Auswahl.Lektionen.SelectedItems.Add("Leer")
-            Auswahl.Hinzufuegen.PerformClick()
-            CanceledRequest = True
-            Auswahl.OK_Button.PerformClick()
+            Dim Auswahl = MultiUnitWählen("Leer")
             Check(CanceledRequest And Auswahl.Visible, "no quiz")
             Check(Not MultiUnitAbfrage And AktuelleAnzahlVokabeln = 5, "lesson Vier back")
             Auswahl.Close()
@@ -167,14 +168,7 @@ Module QuizTests
             Dim Zeile = Function(Fremd As String, Heimisch As String) String.Join(" ", {"0", Fremd, Heimisch, ""}.Concat(Enumerable.Repeat("0", 20)).Select(Function(Feld) """" & Feld & """"))
             File.WriteAllLines(AktuelleLektion, {Zeile("sun", "Sonne"), Zeile("moon", "Mond")})
             MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
-            Dim Auswahl = MyProject.Forms.frmAbfrageMultiUnit
-            Auswahl.Dispose()
-            Auswahl = MyProject.Forms.frmAbfrageMultiUnit
-            Auswahl.Show()
-            Auswahl.Lektionen.SelectedItems.Add("Vier")
-            Auswahl.Lektionen.SelectedItems.Add("Alt")
-            Auswahl.Hinzufuegen.PerformClick()
-            Auswahl.OK_Button.PerformClick()
+            MultiUnitWählen("Vier", "Alt")
             Check(MultiUnitAbfrage And AktuelleAnzahlVokabeln = 7 And Vokabeln(6).Fremdsprache = "sun", AktuelleAnzahlVokabeln & " words")
             LeseVokabeln()
         End Sub)
