@@ -23,6 +23,7 @@ Partial Module modMain
     Public Sub LeseProtokoll()
 
         Dim MeldungAusgegeben As Boolean
+        Dim FehlerhafteZeilen As Integer
 
         System.Windows.Forms.Cursor.Current = Cursors.WaitCursor
         frmVokabelTrainer.slIcon.Image = frmVokabelTrainer.StatusImageList.Images(4)
@@ -54,12 +55,19 @@ Partial Module modMain
                     ' that pass.
                     Do While Not Parser.EndOfData Or ProtokollFileVersion = ""
                         Zeile = Nothing
-                        If Not Parser.EndOfData Then Zeile = Parser.ReadFields()
-                        ' Any first field containing "V" is taken as a header. Anything else means
-                        ' a version 1.0 file whose first line is already an entry.
+                        Try
+                            If Not Parser.EndOfData Then Zeile = Parser.ReadFields()
+                        Catch ex As FileIO.MalformedLineException When ProtokollFileVersion <> ""
+                            ' A malformed entry line is skipped; the user is told after loading.
+                            FehlerhafteZeilen += 1
+                            Continue Do
+                        End Try
+                        ' A first field of the form "V 3.1" is taken as a header. Anything else
+                        ' means a version 1.0 file whose first line is already an entry, whose
+                        ' lesson name may contain a "V".
                         If ProtokollFileVersion = "" Then
                             'Erste Zeile enthält Informationen über die Dateiversion (ab Version 2.0)
-                            If InStr(Zeile(0), "V") > 0 Then
+                            If Zeile(0) Like "V #.#" Then
                                 'Zeile 1 enthält Informationen über die Dateiversion 
                                 ProtokollFileVersion = Zeile(0)
                                 If IsNumeric(Zeile(1)) Then
@@ -98,157 +106,165 @@ Partial Module modMain
                             End If
                         End If
 
-                        ' Tags are matched exactly, including the space. SchreibeProtokoll always
-                        ' writes "V 3.1".
-                        Select Case ProtokollFileVersion
+                        Try
+                            ' Tags are matched exactly, including the space. SchreibeProtokoll always
+                            ' writes "V 3.1".
+                            Select Case ProtokollFileVersion
 
-                            Case "V 3.0", "V 3.1"
-                                ' The field order here must match the order written in
-                                ' SchreibeProtokoll.
-                                ProtokollEintrag(AnzahlProtokolleinträge).Nutzer = Zeile(0)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Sprache = Zeile(1)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Lektion = Zeile(2)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Datum = DecryptDateTime(Zeile(3), DateTimeTypeEnum.DateAndTime)
-                                ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt = DecryptDateTime(Zeile(4), DateTimeTypeEnum.OnlyTime)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = CType(Zeile(5), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).AbgefragteBedeutung = CType(Zeile(6), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Richtig = CType(Zeile(7), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt = CType(Zeile(8), Integer)
-                                'Prozent bestimmen
-                                If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
-                                    ' The division is floating point, and CShort rounds to the
-                                    ' nearest even value on a tie. So 7 of 9 gives 77.78 and
-                                    ' becomes 78, while 1 of 8 gives 12.5 and becomes 12.
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Prozent =
-                                        CShort(ProtokollEintrag(AnzahlProtokolleinträge).Richtig / ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt * 100)
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Prozent = 0
-                                End If
-                                ProtokollEintrag(AnzahlProtokolleinträge).Note = 0
-                                'Note aus der Prozentzahl bestimmen
-                                ProtokollEintrag(AnzahlProtokolleinträge).Note = Notengebung(ProtokollEintrag(AnzahlProtokolleinträge).Prozent, ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart)
-                                'Korrektur der Zeit
-                                If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
-                                    ' Seconds are multiplied by 10 so that one decimal survives in
-                                    ' an Integer. Only the time-of-day part of ZeitGesamt counts;
-                                    ' whole days in the value are dropped.
-                                    ZeitGesamt = (Hour(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 3600 +
-                                    Minute(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 60 +
-                                    Second(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt)) * 10
-                                    ' Integer /= divides in floating point and rounds back to
-                                    ' Integer, so the result is tenths of a second per word.
-                                    ' Example: 2 min 5 s gives 1250; divided by 8 words that is
-                                    ' 156.25, stored as 156 and shown as 15.6.
-                                    ZeitGesamt /= ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt
-                                    Dgesamt = CDec(ZeitGesamt / 10)
-                                    ProtokollEintrag(AnzahlProtokolleinträge).sVok = CStr(Dgesamt)
-                                    ' A whole result such as 1200 / 8 = 150 prints as "15". The
-                                    ' separator and a zero are appended so every value shows one
-                                    ' decimal, for example "15,0" or "15.0", depending on
-                                    ' DezimalTrenner.
-                                    If InStr(1, ProtokollEintrag(AnzahlProtokolleinträge).sVok, DezimalTrenner, CompareMethod.Text) = 0 Then
-                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ProtokollEintrag(AnzahlProtokolleinträge).sVok + DezimalTrenner() + "0"
+                                Case "V 3.0", "V 3.1"
+                                    ' The field order here must match the order written in
+                                    ' SchreibeProtokoll.
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Nutzer = Zeile(0)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Sprache = Zeile(1)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Lektion = Zeile(2)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Datum = DecryptDateTime(Zeile(3), DateTimeTypeEnum.DateAndTime)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt = DecryptDateTime(Zeile(4), DateTimeTypeEnum.OnlyTime)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = CType(Zeile(5), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).AbgefragteBedeutung = CType(Zeile(6), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Richtig = CType(Zeile(7), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt = CType(Zeile(8), Integer)
+                                    'Prozent bestimmen
+                                    If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
+                                        ' The division is floating point, and CShort rounds to the
+                                        ' nearest even value on a tie. So 7 of 9 gives 77.78 and
+                                        ' becomes 78, while 1 of 8 gives 12.5 and becomes 12.
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Prozent =
+                                            CShort(ProtokollEintrag(AnzahlProtokolleinträge).Richtig / ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt * 100)
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Prozent = 0
                                     End If
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).sVok = ""
-                                End If
-
-
-                            Case "V 2.5"
-                                'In der Datei vorkommende Datentypen, alle Zeiten sind jetzt als Zahl im Double-Format gespeichert
-                                'String, Double, String, Integer, Double, Integer, Integer, String, String
-                                ProtokollEintrag(AnzahlProtokolleinträge).Lektion = Zeile(0)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Datum = DateTime.FromOADate(ConvertString2Double(Zeile(1)))
-                                ProtokollEintrag(AnzahlProtokolleinträge).AbgefragteBedeutung = CInt(Zeile(2))
-                                ' In V 2.5 the user is stored as a number. A non-numeric field
-                                ' throws and ends the load through the Catch below.
-                                ProtokollEintrag(AnzahlProtokolleinträge).Nutzer = CStr(CInt(Zeile(3)))
-                                ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt = DateTime.FromOADate(ConvertString2Double(Zeile(4)))
-                                ProtokollEintrag(AnzahlProtokolleinträge).Richtig = CType(Zeile(5), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt = CType(Zeile(6), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Sprache = Zeile(7)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = CType(Zeile(8), Integer)
-                                'Prozent bestimmen
-                                If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Prozent =
-                                        CShort(ProtokollEintrag(AnzahlProtokolleinträge).Richtig / ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt * 100)
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Prozent = 0
-                                End If
-                                ProtokollEintrag(AnzahlProtokolleinträge).Note = 0
-                                'Note aus der Prozentzahl bestimmen
-                                ProtokollEintrag(AnzahlProtokolleinträge).Note = Notengebung(ProtokollEintrag(AnzahlProtokolleinträge).Prozent, ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart)
-                                'Korrektur der Zeit
-                                If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
-                                    ZeitGesamt = (Hour(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 3600 +
-                                    Minute(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 60 +
-                                    Second(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt)) * 10
-                                    ZeitGesamt /= ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt
-                                    Dgesamt = CDec(ZeitGesamt / 10)
-                                    ProtokollEintrag(AnzahlProtokolleinträge).sVok = CStr(Dgesamt)
-                                    If InStr(1, ProtokollEintrag(AnzahlProtokolleinträge).sVok, DezimalTrenner, CompareMethod.Text) = 0 Then
-                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ProtokollEintrag(AnzahlProtokolleinträge).sVok + DezimalTrenner() + "0"
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Note = 0
+                                    'Note aus der Prozentzahl bestimmen
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Note = Notengebung(ProtokollEintrag(AnzahlProtokolleinträge).Prozent, ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart)
+                                    'Korrektur der Zeit
+                                    If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
+                                        ' Seconds are multiplied by 10 so that one decimal survives in
+                                        ' an Integer. Only the time-of-day part of ZeitGesamt counts;
+                                        ' whole days in the value are dropped.
+                                        ZeitGesamt = (Hour(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 3600 +
+                                        Minute(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 60 +
+                                        Second(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt)) * 10
+                                        ' Integer /= divides in floating point and rounds back to
+                                        ' Integer, so the result is tenths of a second per word.
+                                        ' Example: 2 min 5 s gives 1250; divided by 8 words that is
+                                        ' 156.25, stored as 156 and shown as 15.6.
+                                        ZeitGesamt /= ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt
+                                        Dgesamt = CDec(ZeitGesamt / 10)
+                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = CStr(Dgesamt)
+                                        ' A whole result such as 1200 / 8 = 150 prints as "15". The
+                                        ' separator and a zero are appended so every value shows one
+                                        ' decimal, for example "15,0" or "15.0", depending on
+                                        ' DezimalTrenner.
+                                        If InStr(1, ProtokollEintrag(AnzahlProtokolleinträge).sVok, DezimalTrenner, CompareMethod.Text) = 0 Then
+                                            ProtokollEintrag(AnzahlProtokolleinträge).sVok = ProtokollEintrag(AnzahlProtokolleinträge).sVok + DezimalTrenner() + "0"
+                                        End If
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ""
                                     End If
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).sVok = ""
-                                End If
 
-                            Case "V 2.0", "V 1.0"
-                                'In der Datei vorkommende Datentypen:
-                                'String, Double, String, Integer, Double, Integer, Integer, String, String
-                                ProtokollEintrag(AnzahlProtokolleinträge).Lektion = Zeile(0)
-                                ' CType reads the Double in the current culture's number format.
-                                ProtokollEintrag(AnzahlProtokolleinträge).Datum = DateTime.FromOADate(CType(Zeile(1), Double))
-                                ProtokollEintrag(AnzahlProtokolleinträge).AbgefragteBedeutung = CInt(Zeile(2))
-                                ProtokollEintrag(AnzahlProtokolleinträge).Nutzer = Zeile(3)
-                                ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt = DateTime.FromOADate(CType(Zeile(4), Double))
-                                ProtokollEintrag(AnzahlProtokolleinträge).Richtig = CType(Zeile(5), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt = CType(Zeile(6), Integer)
-                                ProtokollEintrag(AnzahlProtokolleinträge).Sprache = Zeile(7)
-                                'Unterscheidung zwischen ja und nein korrigieren, in V 1.0 wurde es als boolean 
-                                'gespeichert, was sowohl nein als auch ja bedeuten konnte, weshalb die Genauigkeit der 
-                                'Prozentzahl in Zweifel zu ziehen ist!
-                                If UCase(Zeile(8)) = UCase("JA") Then
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = 1
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = 0
-                                End If
-                                'Prozent bestimmen
-                                If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Prozent =
-                                        CShort(ProtokollEintrag(AnzahlProtokolleinträge).Richtig / ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt * 100)
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).Prozent = 0
-                                End If
-                                ProtokollEintrag(AnzahlProtokolleinträge).Note = 0
-                                'Note aus der Prozentzahl bestimmen
-                                ProtokollEintrag(AnzahlProtokolleinträge).Note = Notengebung(ProtokollEintrag(AnzahlProtokolleinträge).Prozent, ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart)
-                                'Korrektur der Zeit
-                                If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
-                                    ZeitGesamt = (Hour(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 3600 +
-                                    Minute(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 60 +
-                                    Second(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt)) * 10
-                                    ZeitGesamt /= ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt
-                                    Dgesamt = CDec(ZeitGesamt / 10)
-                                    ProtokollEintrag(AnzahlProtokolleinträge).sVok = CStr(Dgesamt)
-                                    If InStr(1, ProtokollEintrag(AnzahlProtokolleinträge).sVok, DezimalTrenner, CompareMethod.Text) = 0 Then
-                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ProtokollEintrag(AnzahlProtokolleinträge).sVok + DezimalTrenner() + "0"
+
+                                Case "V 2.5"
+                                    'In der Datei vorkommende Datentypen, alle Zeiten sind jetzt als Zahl im Double-Format gespeichert
+                                    'String, Double, String, Integer, Double, Integer, Integer, String, String
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Lektion = Zeile(0)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Datum = DateTime.FromOADate(ConvertString2Double(Zeile(1)))
+                                    ProtokollEintrag(AnzahlProtokolleinträge).AbgefragteBedeutung = CInt(Zeile(2))
+                                    ' In V 2.5 the user is stored as a number. A non-numeric field
+                                    ' throws and ends the load through the Catch below.
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Nutzer = CStr(CInt(Zeile(3)))
+                                    ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt = DateTime.FromOADate(ConvertString2Double(Zeile(4)))
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Richtig = CType(Zeile(5), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt = CType(Zeile(6), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Sprache = Zeile(7)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = CType(Zeile(8), Integer)
+                                    'Prozent bestimmen
+                                    If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Prozent =
+                                            CShort(ProtokollEintrag(AnzahlProtokolleinträge).Richtig / ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt * 100)
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Prozent = 0
                                     End If
-                                Else
-                                    ProtokollEintrag(AnzahlProtokolleinträge).sVok = ""
-                                End If
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Note = 0
+                                    'Note aus der Prozentzahl bestimmen
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Note = Notengebung(ProtokollEintrag(AnzahlProtokolleinträge).Prozent, ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart)
+                                    'Korrektur der Zeit
+                                    If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
+                                        ZeitGesamt = (Hour(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 3600 +
+                                        Minute(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 60 +
+                                        Second(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt)) * 10
+                                        ZeitGesamt /= ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt
+                                        Dgesamt = CDec(ZeitGesamt / 10)
+                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = CStr(Dgesamt)
+                                        If InStr(1, ProtokollEintrag(AnzahlProtokolleinträge).sVok, DezimalTrenner, CompareMethod.Text) = 0 Then
+                                            ProtokollEintrag(AnzahlProtokolleinträge).sVok = ProtokollEintrag(AnzahlProtokolleinträge).sVok + DezimalTrenner() + "0"
+                                        End If
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ""
+                                    End If
 
-                            ' An unknown tag stops reading at the first entry line after the
-                            ' header.
-                            Case Else
-                                System.Windows.Forms.Cursor.Current = Cursors.Default
-                                frmVokabelTrainer.slIcon.Image = Nothing
-                                MsgBox("Die Dateiversion des Protokolls wird von Ihrer Programmversion nicht unterstützt." & vbCrLf &
-                                       "Bitte besorgen Sie sich eine neuere Programmversion.",
-                                       MsgBoxStyle.OkOnly + MsgBoxStyle.Critical,
-                                       "Dateiversion nicht unterstützt")
-                                Exit Do
-                        End Select
+                                Case "V 2.0", "V 1.0"
+                                    'In der Datei vorkommende Datentypen:
+                                    'String, Double, String, Integer, Double, Integer, Integer, String, String
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Lektion = Zeile(0)
+                                    ' CType reads the Double in the current culture's number format.
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Datum = DateTime.FromOADate(CType(Zeile(1), Double))
+                                    ProtokollEintrag(AnzahlProtokolleinträge).AbgefragteBedeutung = CInt(Zeile(2))
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Nutzer = Zeile(3)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt = DateTime.FromOADate(CType(Zeile(4), Double))
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Richtig = CType(Zeile(5), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt = CType(Zeile(6), Integer)
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Sprache = Zeile(7)
+                                    'Unterscheidung zwischen ja und nein korrigieren, in V 1.0 wurde es als boolean 
+                                    'gespeichert, was sowohl nein als auch ja bedeuten konnte, weshalb die Genauigkeit der 
+                                    'Prozentzahl in Zweifel zu ziehen ist!
+                                    If UCase(Zeile(8)) = UCase("JA") Then
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = 1
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart = 0
+                                    End If
+                                    'Prozent bestimmen
+                                    If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Prozent =
+                                            CShort(ProtokollEintrag(AnzahlProtokolleinträge).Richtig / ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt * 100)
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).Prozent = 0
+                                    End If
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Note = 0
+                                    'Note aus der Prozentzahl bestimmen
+                                    ProtokollEintrag(AnzahlProtokolleinträge).Note = Notengebung(ProtokollEintrag(AnzahlProtokolleinträge).Prozent, ProtokollEintrag(AnzahlProtokolleinträge).Abfrageart)
+                                    'Korrektur der Zeit
+                                    If ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt > 0 Then
+                                        ZeitGesamt = (Hour(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 3600 +
+                                        Minute(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt) * 60 +
+                                        Second(ProtokollEintrag(AnzahlProtokolleinträge).ZeitGesamt)) * 10
+                                        ZeitGesamt /= ProtokollEintrag(AnzahlProtokolleinträge).Abgefragt
+                                        Dgesamt = CDec(ZeitGesamt / 10)
+                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = CStr(Dgesamt)
+                                        If InStr(1, ProtokollEintrag(AnzahlProtokolleinträge).sVok, DezimalTrenner, CompareMethod.Text) = 0 Then
+                                            ProtokollEintrag(AnzahlProtokolleinträge).sVok = ProtokollEintrag(AnzahlProtokolleinträge).sVok + DezimalTrenner() + "0"
+                                        End If
+                                    Else
+                                        ProtokollEintrag(AnzahlProtokolleinträge).sVok = ""
+                                    End If
+
+                                ' An unknown tag stops reading at the first entry line after the
+                                ' header; that line is not counted.
+                                Case Else
+                                    System.Windows.Forms.Cursor.Current = Cursors.Default
+                                    frmVokabelTrainer.slIcon.Image = Nothing
+                                    MsgBox("Die Dateiversion des Protokolls wird von Ihrer Programmversion nicht unterstützt." & vbCrLf &
+                                           "Bitte besorgen Sie sich eine neuere Programmversion.",
+                                           MsgBoxStyle.OkOnly + MsgBoxStyle.Critical,
+                                           "Dateiversion nicht unterstützt")
+                                    AnzahlProtokolleinträge -= 1
+                                    Exit Do
+                            End Select
+                        Catch ex As Exception
+                            ' A line with a bad number or date, or too few fields, is not kept: its
+                            ' entry is uncounted, and the user is told after loading.
+                            AnzahlProtokolleinträge -= 1
+                            FehlerhafteZeilen += 1
+                        End Try
                     Loop
                     Parser.Close()
                 Catch ex As FileIO.MalformedLineException
@@ -274,6 +290,12 @@ Partial Module modMain
                    "Es konnten deshalb nicht alle Einträge geladen werden!",
                    MsgBoxStyle.OkOnly + MsgBoxStyle.Critical,
                    "Zu viele Protokolleinträge!")
+        End If
+        If FehlerhafteZeilen > 0 Then
+            MsgBox("Das Protokoll enthält " & FehlerhafteZeilen & " fehlerhafte Zeile(n), die nicht geladen werden konnten." & vbCrLf &
+                   "Sie werden beim nächsten Speichern des Protokolls nicht mehr gesichert!",
+                   MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation,
+                   "Fehlerhafte Protokolleinträge")
         End If
     End Sub
 

@@ -134,6 +134,22 @@ Module QuizTests
             Check(Protokolleinträge() = Vorher, "file unchanged")
         End Sub)
 
+        ' A bad number and a malformed line between good entries are skipped, not the rest of the
+        ' log; an old log without a header may begin with a lesson named with a "V".
+        Add("quiz: the protocol reads past bad lines and old logs", Sub()
+            Dim Vorher = File.ReadAllBytes(ProtokollSpeicherort)
+            File.WriteAllLines(ProtokollSpeicherort, {"'V 3.1' '5'",
+                "'Anna' 'Englisch' 'Eins' '2026-12-01 10:00:00' '00:02:00' '0' '0' '3' '4'",
+                "'Anna' 'Englisch' 'Zwei' '2026-12-02 10:00:00' '00:02:00' '0' '0' 'x' '4'",
+                "'Anna' 'Englisch' 'Drei' '2026-12-03 10:00:00' '00:01:00' '1' '0' '4' '4'",
+                "'Anna' 'Englisch' 'Vier'x '2026-12-04 10:00:00' '00:01:00' '1' '0' '4' '4'",
+                "'Anna' 'Englisch' 'Fünf' '2026-12-05 10:00:00' '00:01:00' '0' '0' '2' '4'"}.Select(Function(z) z.Replace("'", """")))
+            Check(Protokolleinträge() = 3 And ProtokollEintrag(2).Lektion = "Drei" And ProtokollEintrag(3).Lektion = "Fünf", "bad lines: " & ProtokollEintrag(2).Lektion)
+            File.WriteAllLines(ProtokollSpeicherort, {"""Verben"" ""46000"" ""0"" ""Anna"" ""0"" ""3"" ""4"" ""Englisch"" ""NEIN"""})
+            Check(Protokolleinträge() = 1 And ProtokollEintrag(1).Lektion = "Verben", "old log: " & ProtokollFileVersion)
+            File.WriteAllBytes(ProtokollSpeicherort, Vorher)
+        End Sub)
+
         ' A multi-unit quiz over two lessons, chosen in its dialog, saves into both files.
         Add("quiz: multi-unit selection saves both lessons", Sub()
             MyProject.Forms.frmVokabelTrainer.LB_Lektionen.SelectedItem = "Vier"
